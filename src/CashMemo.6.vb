@@ -90,6 +90,62 @@ Partial Public Class CashMemo
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Posts the memo into the stock register: each item's quantity is added to Sale of its
+    ''' commodity's row for the memo date (the row is made when there is none), then the memo is
+    ''' locked. crevert_Click takes it back out.
+    ''' </summary>
+    Private Sub cStock_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cStock.Click
+        If cNo.Text = "" Then
+            MsgBox(" Empty Data.")
+            Exit Sub
+        End If
+        Try
+            st = "select  * from MemoMaster where MemoStatus='unlock' and MemoNo=" & busi.Text * 10000 + cNo.Text
+            adp = New OleDbDataAdapter(st, cn)
+            dsDepo = New DataSet
+            r = adp.Fill(dsDepo, "cha")
+            If r = 0 Then
+                MsgBox(" The Cash Memo is already updated for Stock Register.")
+                Exit Sub
+            End If
+            Dim ccd As String = dsDepo.Tables("cha").Rows(0).Item(1).ToString
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "select  * from MemoItem where MemoNo=" & busi.Text * 10000 + cNo.Text
+            adp = New OleDbDataAdapter(st, cn)
+            dsDepo = New DataSet
+            Dim n As Integer = adp.Fill(dsDepo, "cha")
+            For i = 0 To n - 1
+                Dim ck As String = dsDepo.Tables("cha").Rows(i).Item(1).ToString
+                Dim ck1 As Double = Val(dsDepo.Tables("cha").Rows(i).Item(2).ToString)
+                adp = New OleDbDataAdapter("select  * from " & QuoteTableName(ck) & " where SDate=?", cn)
+                adp.SelectCommand.Parameters.AddWithValue("SDate", ccd)
+                Dim ds1 As New DataSet
+                If adp.Fill(ds1, "cha") = 0 Then
+                    cmd = New OleDbCommand("insert into " & QuoteTableName(ck) & " values(?,0,0,?,0,0,0,'',0,'')", cn)
+                    cmd.Parameters.AddWithValue("SDate", ccd)
+                    cmd.Parameters.AddWithValue("Sale", ck1)
+                Else
+                    cmd = New OleDbCommand("update " & QuoteTableName(ck) & " set Sale=? where SDate=?", cn)
+                    cmd.Parameters.AddWithValue("Sale", Val(ds1.Tables("cha").Rows(0).Item(3).ToString) + ck1)
+                    cmd.Parameters.AddWithValue("SDate", ccd)
+                End If
+                cmd.ExecuteNonQuery()
+            Next
+            st = "update MemoMaster set MemoStatus='lock' where MemoNo=" & busi.Text * 10000 + cNo.Text
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            MsgBox(" Successfully updated Stock Register.")
+            cNo_SelectedIndexChanged(sender, e)
+        Catch ex As Exception
+            MsgBox("Wrong Commodity or Improper Data Enter. Check Properly." + Environment.NewLine + ex.Message)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
     Private Sub print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles print.Click
         PrintFlag = 1
         Try
