@@ -118,3 +118,16 @@ Public Class Dialogs
         tick.Dispose()
     End Sub
 End Class
+
+''' <summary>Raises a control's event as a user's action does, through the form's Handles wiring.</summary>
+Public Module Ui
+    Public Sub Raise(target As Object, eventName As String, Optional args As EventArgs = Nothing)
+        Dim m = target.GetType().GetMethods(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).
+            First(Function(x) x.Name = "On" & eventName AndAlso x.GetParameters().Length = 1)
+        m.Invoke(target, New Object() {If(args, EventArgs.Empty)})
+    End Sub
+
+    Public Sub Click(target As Control)
+        Raise(target, "Click")
+    End Sub
+End Module
