@@ -36,7 +36,7 @@ Public Class TestDb
 
     ''' <summary>Runs SQL (setup data) through the program's own connection.</summary>
     Public Sub Exec(sql As String, ParamArray values() As Object)
-        Dim c As New System.Data.OleDb.OleDbCommand(sql, cn)
+        Dim c = Jet("OleDbCommand", sql, cn)
         For Each v In values
             c.Parameters.AddWithValue("?", v)
         Next
@@ -47,19 +47,24 @@ Public Class TestDb
     End Sub
 
     Public Function Query(sql As String, ParamArray values() As Object) As DataTable
-        Dim c As New System.Data.OleDb.OleDbCommand(sql, cn)
+        Dim a = Jet("OleDbDataAdapter", sql, cn)
         For Each v In values
-            c.Parameters.AddWithValue("?", v)
+            a.SelectCommand.Parameters.AddWithValue("?", v)
         Next
-        Dim t As New DataTable
-        Dim a As New System.Data.OleDb.OleDbDataAdapter(c)
-        a.Fill(t)
-        Return t
+        Dim d As New DataSet
+        a.Fill(d, "t")
+        Return d.Tables("t")
     End Function
 
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
         Dim t = Query(sql, values)
         Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
+    End Function
+
+    ' Creates one of the program's OleDb classes: the stand-in in belraVan.exe, which the test
+    ' project cannot name apart from System.Data's.
+    Public Shared Function Jet(typeName As String, ParamArray args() As Object) As Object
+        Return Activator.CreateInstance(cn.GetType().Assembly.GetType("System.Data.OleDb." & typeName), args)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
