@@ -256,7 +256,7 @@ Partial Public Class TruckReport
                 End If
                 qty = qty + Val(dsInv.Tables("INV").Rows(p)(6).ToString)
                 amt = amt + Val(dsInv.Tables("INV").Rows(p)(7).ToString)
-                lssrate = lssrate + Val(dsInv.Tables("INV").Rows(p)(9).ToString)
+                lssrate = lssrate + Val(dsInv.Tables("INV").Rows(p)(11).ToString)
                 olddly = dly
                 uname = smonth(olddly) & paydt.Year
             Next

@@ -152,16 +152,16 @@ Public Class checkRegister
                 cn.Close() : cn.Open()
             End If
             Try
-                ' Errors from these statements are ignored, so a SaleRegTemp that does not exist
-                ' yet does not stop the rebuild.
+                ' Errors from the drop are ignored, so a SaleRegTemp that does not exist yet does
+                ' not stop the rebuild.
                 st = "drop table SaleRegTemp"
-                cmd = New OleDbCommand(st, cn)
-                cmd.ExecuteNonQuery()
-                st = "delete from checkReg"
                 cmd = New OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
             End Try
+            st = "delete from checkReg"
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
             Dim Sttt As String = ""
             ' SaleRegTemp is rebuilt each run because it gets one text column per row of Commo, in
             ' Commodity order. Each commodity name is used as a column name, so it must be a valid
@@ -310,12 +310,15 @@ Public Class checkRegister
             adp = New OleDbDataAdapter(st, cn)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            ds1.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = ds1
             dg1.DataMember = "cha"
 
             Dim roW As Integer
-            roW = dg1.Rows.Count - 1
+            roW = dg1.Rows.Count - 2
             Dim lastRow As DataGridViewRow
             lastRow = dg1.Rows(roW)
             Dim sum1 As Double = 0.0
@@ -327,9 +330,8 @@ Public Class checkRegister
             lastRow.DefaultCellStyle.BackColor = System.Drawing.Color.LightPink
             lastRow.DefaultCellStyle.Font = New Font("Tahoma", 9)
 
-            ' Per-column totals go into the grid's last row, which is the blank new-row line the
-            ' grid shows by default. TotalQty is still empty here, so its total is 0.00000 until
-            ' the row-total loop below overwrites it.
+            ' Per-column totals go into the blank row added after the fill. TotalQty is still
+            ' empty here, so its total is 0.00000 until the row-total loop below overwrites it.
             For i = 5 To dg1.ColumnCount - 1
                 sum1 = 0.0
                 For p = 0 To dg1.RowCount - 1
@@ -345,7 +347,7 @@ Public Class checkRegister
                 lastRow.Cells(i).Value = Format(sum1, "0.00000")
             Next
             sum2 = 0.0
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 sum2 = 0.0
                 ' Columns 5 to ColumnCount - 2 are the commodity columns. For a row with 2.50000
                 ' and 1.00000 in two commodities, TotalQty becomes 3.50000.
@@ -385,11 +387,14 @@ Public Class checkRegister
             adp = New OleDbDataAdapter(st, cn)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            ds1.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = ds1
             dg1.DataMember = "cha"
             Dim roW As Integer
-            roW = dg1.Rows.Count - 1
+            roW = dg1.Rows.Count - 2
             Dim lastRow As DataGridViewRow
             lastRow = dg1.Rows(roW)
             Dim sum1 As Double = 0.0
@@ -416,7 +421,7 @@ Public Class checkRegister
                 lastRow.Cells(i).Value = Format(sum1, "0.00000")
             Next
             sum2 = 0.0
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 sum2 = 0.0
                 For p = 5 To dg1.ColumnCount - 2
                     Try
@@ -459,7 +464,7 @@ Public Class checkRegister
 
     End Sub
 
-    Private Sub cWee_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cWee_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cWee.SelectedIndexChanged
         rd1.Checked = True
         rd2.Checked = False
     End Sub
@@ -484,9 +489,6 @@ Public Class checkRegister
 
     Private Sub cWee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cWee.Click
 
-    End Sub
-
-    Private Sub cWee_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cWee.SelectedIndexChanged
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
