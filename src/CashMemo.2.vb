@@ -28,7 +28,13 @@ Partial Public Class CashMemo
             a.ShowDialog()
 
         End If
+        Call fillLists(sender, e)
+    End Sub
 
+    ''' <summary>
+    ''' The rest of Load, after the expiry check: numbering, months, number words, lists and rates.
+    ''' </summary>
+    Friend Sub fillLists(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Call new_inv_Click(sender, e)
         Call initItem()
         bYear.Text = busi.Text
@@ -223,9 +229,7 @@ Partial Public Class CashMemo
             SAVE.Visible = True
             Dim db As Double
             db = q1 + q2 + q3 + q4 + q5 + q6 + q7 + q8 + q9 + q10 + q11 + q12
-            Dim d As Integer
-            ' Converting the formatted text to Integer rounds the total quantity to a whole
-            ' number, with halves going to the even number.
+            Dim d As String
             d = Format(db, "0.00000")
             totqty21.Text = d
             Dim db1, db2, db3, db4 As Double

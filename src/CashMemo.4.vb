@@ -259,8 +259,9 @@ fff:
             dg1.DataSource = dsDepo
             r = adp.Fill(dsDepo, "cha")
             co.Text = CType(r, String)
-            dg1.DataSource = dsDepo
-            dg1.DataMember = "cha"
+            ' Bound to the table itself: a DataMember left at "cha" makes Mono's grid refuse the
+            ' next DataSet that has no such table (new_inv, cnew, the next showItem).
+            dg1.DataSource = dsDepo.Tables("cha")
 
             Dim ta1 As Double, ta4 As Single
             Dim c11 As Double = 0, c12 As Double = 0, c123 As Double = 0

@@ -8,8 +8,7 @@ Partial Public Class CashMemo
         Dim ds As New DataSet
         Dim n As Integer = adp.Fill(ds, "cha")
         co.Text = n
-        dg1.DataSource = ds
-        dg1.DataMember = "cha"
+        dg1.DataSource = ds.Tables("cha")
         Dim i As Integer
         Dim q As Single
         Dim q10, q20, tq As Double
@@ -286,6 +285,92 @@ Partial Public Class CashMemo
 
         Catch ex As Exception
             MsgBox("Duplicate Memo or Empty Data or Improper Data Enter. Check Properly.")
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub cDELETE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cDELETE.Click
+        If MessageBox.Show(" Confirm Delete Cash Memo?   ", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = System.Windows.Forms.DialogResult.No Then
+            Exit Sub
+        End If
+        If cNo.Text = "" Then
+            MsgBox(" Empty Data.")
+            Exit Sub
+        End If
+        Try
+            st = "select  * from MemoMaster where MemoNo=" & (busi.Text * 10000 + cNo.Text)
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            If (r = 0) Then
+                MsgBox(" Invalid Cash Memo Code.")
+                Exit Sub
+            End If
+            ' A locked memo is posted to the stock register: revert it first.
+            If ds.Tables("cha").Rows(0).Item(10).ToString = "lock" Then
+                MsgBox(" The Cash Memo is updated for Stock Register. Revert it first.")
+                Exit Sub
+            End If
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "delete from MemoItem where MemoNo=" & (busi.Text * 10000 + cNo.Text)
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            st = "delete from MemoMaster where MemoNo=" & (busi.Text * 10000 + cNo.Text)
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            cn.Close()
+            MsgBox(" Successfully Deleted Memo.")
+            new_inv_Click(sender, e)
+        Catch ex As Exception
+            MsgBox("Invalid Memo or Improper Data. Check Properly." + Environment.NewLine + ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Copies the loaded memo, header and items, under the next number (as cnew proposes it). The
+    ''' copy is 'unlock': it is not in the stock register until cStock posts it.
+    ''' </summary>
+    Private Sub ccopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ccopy.Click
+        If cNo.Text = "" Then
+            MsgBox(" Empty Data.")
+            Exit Sub
+        End If
+        Try
+            Dim old As Double = busi.Text * 10000 + cNo.Text
+            st = "select  * from MemoMaster where MemoNo=" & old
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            If (r = 0) Then
+                MsgBox(" Invalid Cash Memo Code.")
+                Exit Sub
+            End If
+            cnew_Click(sender, e)
+            Dim nw As Double = busi.Text * 10000 + cNo.Text
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "insert into MemoMaster select ?,MemoDate,forMonth,forWeek,DealerCode,Block,IndentNoDate,Truck,ChequeNo,ChequeDate,'unlock',MemoRemark,Dname,Daddress from MemoMaster where MemoNo=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", nw)
+            cmd.Parameters.AddWithValue("?", old)
+            cmd.ExecuteNonQuery()
+            st = "insert into MemoItem select ?,Commodity,Qty,Rate,Amount,Bag from MemoItem where MemoNo=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", nw)
+            cmd.Parameters.AddWithValue("?", old)
+            cmd.ExecuteNonQuery()
+            cn.Close()
+            cNo.Items.Add(cNo.Text)
+            cNo_SelectedIndexChanged(sender, e)
+            MsgBox(" Memo Copied. New No=" & cNo.Text)
+        Catch ex As Exception
+            MsgBox("Duplicate Memo or Improper Data. Check Properly." + Environment.NewLine + ex.ToString)
         Finally
             cn.Close()
         End Try
