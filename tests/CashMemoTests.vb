@@ -276,15 +276,21 @@ Public Class CashMemoTests
             Dim f = Open(db)
             f.dblo.Text = "B1"
             Ui.Click(f.createALLMemo)
-            db.Exec("update MemoMaster set MemoStatus='unlock' where MemoNo=25260002")
-            f.cMon.Text = "Feb.2026" : f.cWee.Text = "2nd" : f.dblo.Text = "B1" : f.cnam1.Text = "PHH_ATTA"
+            db.Exec("update MemoMaster set MemoStatus='unlock'")
+            f.cMon.Text = "Feb.2026" : f.cWee.Text = "2nd" : f.dblo.Text = "B1" : f.cnam1.Text = "SPL_RICE"
             Ui.Click(f.deleteIndvi)
-            Assert.Equal(2L, db.Scalar("select count(*) from MemoMaster"))
-            f.cMon.Text = "Feb.2026" : f.cWee.Text = "2nd" : f.dblo.Text = "B1"
-            Ui.Click(f.deleteAll)
             Assert.Equal(25260001.0, db.Scalar("select MemoNo from MemoMaster"))
             Assert.Equal(0L, db.Scalar("select count(*) from MemoItem where MemoNo=25260002"))
-            Assert.Contains("1 Memos' Deleted.", dlg.Text)
+            ' A locked memo stays.
+            db.Exec("update MemoMaster set MemoStatus='lock'")
+            f.cMon.Text = "Feb.2026" : f.cWee.Text = "2nd" : f.dblo.Text = "B1"
+            Ui.Click(f.deleteAll)
+            Assert.Equal(1L, db.Scalar("select count(*) from MemoMaster"))
+            db.Exec("update MemoMaster set MemoStatus='unlock'")
+            f.cMon.Text = "Feb.2026" : f.cWee.Text = "2nd" : f.dblo.Text = "B1"
+            Ui.Click(f.deleteAll)
+            Assert.Equal(0L, db.Scalar("select count(*) from MemoItem"))
+            Assert.Equal("1 Memos' Deleted.|0 Memos' Deleted.|1 Memos' Deleted.", String.Join("|", dlg.Messages.Where(Function(m) m.Contains("Deleted"))))
         End Using
     End Sub
 
