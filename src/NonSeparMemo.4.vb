@@ -241,6 +241,50 @@ Partial Public Class NonSeparMemo
 
     End Sub
 
+    Private Sub cNo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cNo.KeyPress
+        ' A typed number raises no SelectedIndexChanged, so Enter loads it.
+        If e.KeyChar = Chr(13) Then
+            cNo_SelectedIndexChanged(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Loads memo busi * 10000 + cNo: the header into the form, then its items into the grid.
+    ''' The dealer name is set while its own handler is off, so that loading a memo does not look
+    ''' the dealer up again nor warn that the memo exists.
+    ''' </summary>
+    Private Sub cNo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cNo.SelectedIndexChanged
+        Try
+            st = "select  * from NonMemoMaster where MemoNo=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            If r = 0 Then
+                MsgBox(" Invalid Cash Memo Code.")
+            Else
+                makeEmpty()
+                With ds.Tables("cha").Rows(0)
+                    cdat.Text = .Item(1).ToString
+                    cMon.Text = .Item(2).ToString
+                    cWee.Text = .Item(3).ToString
+                    dcod.Text = .Item(4).ToString
+                    dblo.Text = .Item(5).ToString
+                    cSCF.Text = .Item(6).ToString
+                    ctno.Text = .Item(7).ToString
+                    rema.Text = .Item(11).ToString
+                    RemoveHandler dnam.SelectedIndexChanged, AddressOf dnam_SelectedIndexChanged
+                    dnam.Text = .Item(12).ToString
+                    AddHandler dnam.SelectedIndexChanged, AddressOf dnam_SelectedIndexChanged
+                    dadd.Text = .Item(13).ToString
+                End With
+                showItem(CDbl(busi.Text) * 10000 + CDbl(cNo.Text))
+            End If
+        Catch ex As Exception
+            MsgBox(" Selection Error" & ex.ToString)
+        End Try
+    End Sub
+
     Private Sub dnam_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles dnam.SelectedIndexChanged
         Try
             Dim ds As New DataSet
