@@ -75,9 +75,9 @@ Partial Public Class NonSeparMemo
                     dnam.Text = ds.Tables("com").Rows(0).Item(2)
                     dadd.Text = ds.Tables("com").Rows(0).Item(3).ToString
 
-                    ' The loop's end value is fixed when the loop starts. qtyAlready overwrites r
-                    ' on each pass, so after the loop r no longer holds the allocation row count.
-                    For i = 0 To r - 1
+                    ' Setting dnam above runs dnam_SelectedIndexChanged, and qtyAlready runs on each
+                    ' pass: both overwrite r, so the loop counts the allocation rows themselves.
+                    For i = 0 To ds11.Tables("cha").Rows.Count - 1
                         num = ds11.Tables("cha").Rows(i).Item(5).ToString
                         fdate = ds11.Tables("cha").Rows(i).Item(8).ToString
                         cSCF.Text = fdate
