@@ -43,7 +43,7 @@ CREATE TABLE NonMemoAdvItem (forMonth TEXT COLLATE NOCASE, forWeek TEXT COLLATE 
   Block TEXT COLLATE NOCASE, ToDate TEXT COLLATE NOCASE, UNIQUE (forMonth, forWeek, DealerCode, Commodity));
 
 -- Non-PDS memos. Takes MemoMaster's 14 columns (cashmemo_PRINT.vb:27 maps it slot by slot,
--- readers name MemoRemark/Truck/Dname...); NonCashMemo.vb's 8-value insert must be mended.
+-- readers name MemoRemark/Truck/Dname...); NonCashMemo's SAVE writes all 14 (blanks but date).
 CREATE TABLE NonMemoMaster (MemoNo NUMBER PRIMARY KEY, MemoDate TEXT COLLATE NOCASE, forMonth TEXT COLLATE NOCASE,
   forWeek TEXT COLLATE NOCASE, DealerCode TEXT COLLATE NOCASE, Block TEXT COLLATE NOCASE,
   IndentNoDate TEXT COLLATE NOCASE, Truck TEXT COLLATE NOCASE, ChequeNo TEXT COLLATE NOCASE,
