@@ -1195,7 +1195,7 @@ h1:
             dg1.DataMember = "cha"
             Dim tot As Double = 0
             For i = 0 To r - 1
-                tot = tot + CDbl(ds1.Tables("cha").Rows(i).Item(2).ToString)
+                tot = tot + CDbl(ds1.Tables("cha").Rows(i).Item(3).ToString)
             Next
 
             toS.Text = Format(tot, "0.00")
@@ -1311,4 +1311,13 @@ h1:
     Private Sub dblo_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dblo.SelectedIndexChanged
 
     End Sub
+End Class
+
+''' <summary>
+''' The report printed after "Total Sales" (type "ALLsale"): the NonSaleRegSumm rows that job
+''' builds (period in DealerCode, commodity, unit, total quantity and total amount).
+''' </summary>
+Public Class NonsaleRegAllSale
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+    Public Overrides Property ResourceName() As String = "NonsaleRegAllSale.rpt"
 End Class

@@ -52,11 +52,11 @@ Partial Public Class SaleReg
                     End If
 
                     ' This runs after the writes above, so a memo number column ends up without
-                    ' its first four characters, e.g. "ABCD123" becomes "123". A value of exactly
-                    ' four characters is written whole, and a shorter one throws.
+                    ' its first four characters, e.g. "ABCD123" becomes "123". A value of four
+                    ' characters or fewer is written whole.
                     If dg1.Columns(j).HeaderText.ToLower.Contains("memono") Then
 
-                        If dg1.Item(j, i).Value.ToString.Substring(4) = "" Then
+                        If dg1.Item(j, i).Value.ToString.Length <= 4 Then
 
                             xlWorkSheet1.Cells(i + 2, j + 1) = dg1.Item(j, i).Value.ToString
 

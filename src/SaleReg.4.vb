@@ -239,8 +239,8 @@ Partial Public Class SaleReg
                 Dim depo As String = Format(Val(dsDepo.Tables("cha").Rows(0).Item(0).ToString), "0.00")
 
                 ' OLE DB parameters are positional, so the single ? here is the dealer code. depo
-                ' is pasted into the text as a number formatted "0.00".
-                Dim st1 As String = "update SaleRegTemp set NFSA=" & depo & " where DealerCode= ?"
+                ' is pasted into the text as a number formatted "0.00" and added to the dealer's total.
+                Dim st1 As String = "update SaleRegTemp set NFSA=NFSA+" & depo & " where DealerCode= ?"
                 cmd = New OleDbCommand(st1, cn)
                 cmd.Parameters.AddWithValue("@DealerCode", dComp)
                 Dim rf As Integer = cmd.ExecuteNonQuery()
@@ -420,6 +420,126 @@ Partial Public Class SaleReg
         Finally
             cn.Close()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Every sale of the picked commodity in the picked dates, memo by memo; toS is the total amount.
+    ''' </summary>
+    Private Sub dealCommBased_Click(sender As System.Object, e As System.EventArgs) Handles dealCommBased.Click
+        Try
+            If cnam.Text = "" Then
+                MsgBox(" Empty Data of Commodity.")
+                Exit Sub
+            End If
+            st = "select m.forMonth,m.forWeek,m.MemoNo,m.MemoDate,m.Dname,i.Qty,i.Rate,i.Amount from MemoMaster m,MemoItem i where m.MemoNo=i.MemoNo and i.Commodity=? and cdate(m.MemoDate) between cdate(?) and cdate(?) order by cdate(m.MemoDate),3"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cnam.Text)
+            adp.SelectCommand.Parameters.AddWithValue("?", dp1.Text)
+            adp.SelectCommand.Parameters.AddWithValue("?", dp2.Text)
+            Dim ds As New DataSet
+            dg1.DataSource = ds
+            r = adp.Fill(ds, "cha")
+            co.Text = r
+            dg1.DataSource = ds
+            dg1.DataMember = "cha"
+            Dim tot As Double = 0
+            For i = 0 To r - 1
+                tot = tot + CDbl(ds.Tables("cha").Rows(i).Item(7).ToString)
+            Next
+            toS.Text = Format(tot, "0.00")
+        Catch ex As Exception
+            MsgBox(" Selection Error" & ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Quantity and amount sold per block and commodity in the picked dates. The rows are kept in
+    ''' RateAmtTemp (Block in iName, Commodity in Title) for the "block" print; toS is the total amount.
+    ''' </summary>
+    Private Sub blockr_Click(sender As System.Object, e As System.EventArgs) Handles blockr.Click
+        Try
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "delete from RateAmtTemp"
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            st = "insert into RateAmtTemp(iName,Title,Qty,Amount,FromDate,ToDate) select m.Block,i.Commodity,sum(i.Qty),sum(i.Amount),?,? from MemoMaster m,MemoItem i where m.MemoNo=i.MemoNo and cdate(m.MemoDate) between cdate(?) and cdate(?) group by m.Block,i.Commodity"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", dp1.Text)
+            cmd.Parameters.AddWithValue("?", dp2.Text)
+            cmd.Parameters.AddWithValue("?", dp1.Text)
+            cmd.Parameters.AddWithValue("?", dp2.Text)
+            cmd.ExecuteNonQuery()
+
+            type = "block"
+            stPrint = "select * from RateAmtTemp order by iName,Title"
+            st = "select iName as Block,Title as Commodity,format(Qty,'0.00000') as Quantity,format(Amount,'0.00') as Amt from RateAmtTemp order by iName,Title"
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            co.Text = r
+            dg1.DataSource = ds
+            dg1.DataMember = "cha"
+            Dim tot As Double = 0
+            For i = 0 To r - 1
+                tot = tot + Val(ds.Tables("cha").Rows(i).Item(3).ToString)
+            Next
+            toS.Text = Format(tot, "0.00")
+            If r = 0 Then MsgBox("No Sale")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub blockRepo_Click(sender As System.Object, e As System.EventArgs) Handles blockRepo.Click
+        type = "block"
+        stPrint = "select * from RateAmtTemp order by iName,Title"
+        Dim pr As New SaleReg_PRINT
+        pr.Show()
+    End Sub
+
+    Private Sub printDetail_Click(sender As System.Object, e As System.EventArgs) Handles printDetail.Click
+        type = "register"
+        Dim pr As New SaleReg_PRINT
+        pr.Show()
+    End Sub
+
+    Private Sub printSumm_Click(sender As System.Object, e As System.EventArgs) Handles printSumm.Click
+        type = "sregister"
+        stPrint = "select * from SaleRegSumm order by val(DealerAddress)"
+        Dim pr As New SaleReg_PRINT
+        pr.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the selected grid cells and their total in a Sum_Display window.
+    ''' </summary>
+    Private Sub dgSum_Click(sender As System.Object, e As System.EventArgs) Handles dgSum.Click
+        Dim selectCount As Integer = dg1.GetCellCount(DataGridViewElementStates.Selected)
+        If selectCount > 0 Then
+            If dg1.AreAllCellsSelected(True) Then
+                MessageBox.Show("All cells are selected." & selectCount, "Selected Cells")
+            Else
+                Try
+                    Dim sb As New System.Text.StringBuilder
+                    Dim total_ As Double = 0
+                    For i = 0 To selectCount - 1
+                        sb.Append("Item " & i + 1 & " : " & dg1.SelectedCells(i).Value.ToString)
+                        total_ += (0 + dg1.SelectedCells(i).Value.ToString)
+                        sb.Append(Environment.NewLine)
+                    Next
+                    total_ = Format(total_, "0.000")
+                    sb.Append("Total:(" & selectCount & ") = " & total_)
+                    Dim cc As New Sum_Display
+                    cc.t1.Text = sb.ToString
+                    cc.Text = "Selected Cells Values."
+                    cc.Show()
+                Catch
+                    MsgBox("Invalid Data.")
+                End Try
+            End If
+        End If
     End Sub
 
 End Class

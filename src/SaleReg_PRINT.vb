@@ -366,6 +366,22 @@ Public Class SaleReg_PRINT
                 Dim cry As New NonsaleRegSummOneDay
                 cry.SetDataSource(pds.Tables("INV"))
                 CRV1.ReportSource = cry
+            ElseIf type = "CommoSale" Then
+                st = stPrint
+                adp = New OleDbDataAdapter(st, cn)
+                pds = New DataSet
+                r = adp.Fill(pds, "INV")
+                Dim cry As New saleRegCommoSale
+                cry.SetDataSource(pds.Tables("INV"))
+                CRV1.ReportSource = cry
+            ElseIf type = "ALLsale" Then
+                st = stPrint
+                adp = New OleDbDataAdapter(st, cn)
+                pds = New DataSet
+                r = adp.Fill(pds, "INV")
+                Dim cry As New NonsaleRegAllSale
+                cry.SetDataSource(pds.Tables("INV"))
+                CRV1.ReportSource = cry
 
             ElseIf type = "nonperiod" Then
                 ' Rows whose total is 0 are dropped, so commodities with no movement in the period
