@@ -294,10 +294,10 @@ Partial Public Class SaleReg
                     Dim depo As String = 0
                     If rd <> 0 Then depo = Format(Val(dsDepo.Tables("cha").Rows(0).Item(0).ToString), "0.00")
 
-                    ' This is an update-then-insert keyed on DealerCode. Additional is set to this
-                    ' memo's amount, and a new row is inserted only when no row exists yet for the
+                    ' This is an update-then-insert keyed on DealerCode. This memo's amount is added
+                    ' to Additional, and a new row is inserted only when no row exists yet for the
                     ' dealer, with NFSA 0.
-                    Dim st1 As String = "update SaleRegTemp set Additional=" & depo & " where DealerCode=?"
+                    Dim st1 As String = "update SaleRegTemp set Additional=Additional+" & depo & " where DealerCode=?"
                     cmd = New OleDbCommand(st1, cn)
                     cmd.Parameters.AddWithValue("@DealerCode", dComp)
                     Dim rf As Integer = cmd.ExecuteNonQuery()
