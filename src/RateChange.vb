@@ -1060,7 +1060,7 @@ Public Class RateChange
                     Catch ex As Exception
                     End Try
                     Dim ataRDPRKSY As Double = nfsardbkQty20K + nonDRDP + nonRDP5k + RateNFSA
-                    Dim totAmount As Double = atNRQty20K + atNRQty5k + atNFSA
+                    Dim totAmount As Double = ataQty20K + atNRQty20K + atNRQty5k + atNFSA
 
                     grTotal = grTotal + totAmount
                     ' This is a positional insert. The order and count of values must match
