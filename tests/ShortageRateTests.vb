@@ -26,6 +26,12 @@ Public Class ShortageRateTests
         Return CType(Application.OpenForms.OfType(Of SaleReg_PRINT).Last().CRV1.ReportSource, ReportDocument)
     End Function
 
+    ''' <summary>Opens a form as the program does, through MainMenu's menu item (MainMenu is not shown).</summary>
+    Private Shared Function Opened(Of T As Form)(item As Func(Of MainMenu, ToolStripItem)) As T
+        Ui.Raise(item(New MainMenu), "Click")
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
     Private Shared Function Cell(row As Integer) As DataGridViewCellEventArgs
         Return New DataGridViewCellEventArgs(0, row)
     End Function
@@ -34,8 +40,7 @@ Public Class ShortageRateTests
 
     Private Shared Function ShortageOf(db As TestDb) As Shortage
         Commodity(db, "RICE")
-        Dim f As New Shortage
-        f.Show()
+        Dim f = Opened(Of Shortage)(Function(m) m.ShortageHandleToolStripMenuItem)
         f.cnam.Text = "RICE"
         Return f
     End Function
@@ -112,8 +117,7 @@ Public Class ShortageRateTests
 
     Private Shared Function NonShortageOf(db As TestDb) As NonShortage
         Commodity(db, "SOAP", True)
-        Dim f As New NonShortage
-        f.Show()
+        Dim f = Opened(Of NonShortage)(Function(m) m.ToolStripMenuItem4)
         f.cnam.SelectedItem = "SOAP"
         Return f
     End Function
@@ -162,9 +166,8 @@ Public Class ShortageRateTests
 
     ''' <summary>The form as MainMenu opens it: r1 = sale to, r2 = purchase from another distributor.</summary>
     Private Shared Function Transfer(db As TestDb, sale As Boolean, day As Integer, qty As String) As TransWithDistri
-        Dim f As New TransWithDistri
-        If sale Then f.r1.Checked = True Else f.r2.Checked = True
-        f.Show()
+        Dim f = Opened(Of TransWithDistri)(Function(m) If(sale, m.TransferToOtherDistributorToolStripMenuItem, m.ReceiveFromOtherDistributorToolStripMenuItem))
+        Assert.Equal(sale, f.r1.Checked)
         f.tdat.Value = New Date(2025, 4, day)
         f.cnamF.Text = "RICE" : f.disNa.Text = "KALI TRADERS" : f.Ono.Text = "O/7"
         f.qty11.Text = qty : f.rat.Text = "10" : f.amt.Text = CStr(CDbl(qty) * 10)
@@ -280,9 +283,7 @@ Public Class ShortageRateTests
         db.Exec("insert into dealer values('1','BLK','ASHA STORE','Kalna','','')")
         db.Exec("insert into dealer values('2','BLK','BINA STORE','Katwa','','')")
         db.Exec("insert into DoMaster(DOno,GoDown,Commodity) values('D1','FCI KALNA','RICE')")
-        Dim f As New RateChange
-        f.Show()
-        Return f
+        Return Opened(Of RateChange)(Function(m) m.ChangeRateToolStripMenuItem)
     End Function
 
     <Fact>
@@ -359,8 +360,7 @@ Public Class ShortageRateTests
         Next
         db.Exec("insert into MemoItem values(20250002,'RKSY_RICE',2,0,0,0)")
         db.Exec("insert into MemoItem values(20250002,'SUGAR',1,0,0,0)")
-        Dim f As New RateChange
-        f.Show()
+        Dim f = Opened(Of RateChange)(Function(m) m.RebateBillToolStripMenuItem)
         f.cMon.Text = "Apr.2025"
         Return f
     End Function
