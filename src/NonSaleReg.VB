@@ -1312,12 +1312,3 @@ h1:
 
     End Sub
 End Class
-
-''' <summary>
-''' The report printed after "Total Sales" (type "ALLsale"): the NonSaleRegSumm rows that job
-''' builds (period in DealerCode, commodity, unit, total quantity and total amount).
-''' </summary>
-Public Class NonsaleRegAllSale
-    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
-    Public Overrides Property ResourceName() As String = "NonsaleRegAllSale.rpt"
-End Class

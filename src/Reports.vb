@@ -172,3 +172,22 @@ Public Class Noncr2_Weekly
     Inherits ReportClass
     Public Overrides Property ResourceName() As String = "Noncr2_Weekly.rpt"
 End Class
+
+''' <summary>
+''' The report printed after "Scheme-wise Daily/Monthly Sale" (type "CommoSale"): the SaleReg rows
+''' those jobs stage (date or month, quantity and amount in the PHH_RICE columns, the commodity in
+''' NoOfHead, the dates in DealerName and DealerAddress).
+''' </summary>
+Public Class saleRegCommoSale
+    Inherits ReportClass
+    Public Overrides Property ResourceName() As String = "saleRegCommoSale.rpt"
+End Class
+
+''' <summary>
+''' The report printed after "Total Sales" (type "ALLsale"): the NonSaleRegSumm rows that job
+''' builds (period in DealerCode, commodity, unit, total quantity and total amount).
+''' </summary>
+Public Class NonsaleRegAllSale
+    Inherits ReportClass
+    Public Overrides Property ResourceName() As String = "NonsaleRegAllSale.rpt"
+End Class

@@ -138,13 +138,3 @@ Partial Public Class SaleReg
 
     End Sub
 End Class
-
-''' <summary>
-''' The report printed after "Scheme-wise Daily/Monthly Sale" (type "CommoSale"): the SaleReg rows
-''' those jobs stage (date or month, quantity and amount in the PHH_RICE columns, the commodity in
-''' NoOfHead, the dates in DealerName and DealerAddress).
-''' </summary>
-Public Class saleRegCommoSale
-    Inherits ReportClass
-    Public Overrides Property ResourceName() As String = "saleRegCommoSale.rpt"
-End Class
