@@ -339,6 +339,22 @@ Public Class SaleReg_PRINT
                 Dim cry As New cr2_Yearly
                 cry.SetDataSource(pds.Tables("INV"))
                 CRV1.ReportSource = cry
+            ElseIf type = "yearMonth" Then
+                st = stPrint
+                adp = New OleDbDataAdapter(st, cn)
+                pds = New DataSet
+                Dim a As Integer = adp.Fill(pds, "INV")
+                Dim cry As New cr2_Yearly
+                cry.SetDataSource(pds.Tables("INV"))
+                CRV1.ReportSource = cry
+            ElseIf type = "NewNewperiod" Then
+                st = "select * from CommoStockTemp order by Commodity"
+                adp = New OleDbDataAdapter(st, cn)
+                pds = New DataSet
+                Dim a As Integer = adp.Fill(pds, "INV")
+                Dim cry As New cr2_MonthlyNew
+                cry.SetDataSource(pds.Tables("INV"))
+                CRV1.ReportSource = cry
             ElseIf type = "consol" Then
 
 

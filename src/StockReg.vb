@@ -1179,7 +1179,7 @@ Public Class StockReg
 
     End Sub
 
-    Private Sub cWee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cWee_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cWee.Click
         Try
 
 
@@ -1357,12 +1357,13 @@ Public Class StockReg
             sal = 0.0
             clos = 0.0
 
-            For Module1.k = 0 To dm1 - 1
+            ' One pass past the last row (month 0) closes the last month through the same figures.
+            For Module1.k = 0 To dm1
 
                 Dim dtl As Date
-                dtl = CDate(ds1.Tables("cha").Rows(Module1.k).Item(0).ToString())
+                dtl = CDate(ds1.Tables("cha").Rows(Math.Min(Module1.k, dm1 - 1)).Item(0).ToString())
 
-                Dim ml As Integer = dtl.Month
+                Dim ml As Integer = IIf(Module1.k = dm1, 0, dtl.Month)
 
 
                 If (mo <> ml) Then
@@ -1387,7 +1388,7 @@ Public Class StockReg
                     Dim daql As Double
                     daql = 0.0
 
-                    Module1.st = "select sum(QtyLifted) from DoQtyLifted where DOno in( Select DOno from DoMaster where DOmonth<>'" & sdt & "' and Commodity=?)"
+                    Module1.st = "select sum(QtyLifted) from DoQtyLifted where DOno in( Select DOno from DoMaster where DOmonth='" & sdt & "' and Commodity=?)"
                     Module1.adp = New OleDb.OleDbDataAdapter(Module1.st, Module1.cn)
                     Module1.adp.SelectCommand.Parameters.AddWithValue("?", cnam.Text)
                     ds = New DataSet
@@ -1441,6 +1442,7 @@ Public Class StockReg
 
 
                 End If
+                If Module1.k = dm1 Then Exit For
 
                 dv = dv + CDbl(ds1.Tables("cha").Rows(Module1.k).Item(2).ToString())
                 rc = rc + CDbl(ds1.Tables("cha").Rows(Module1.k).Item(7).ToString())
@@ -1453,18 +1455,6 @@ Public Class StockReg
                 sdt = smonth(mo) & dtl.Year
 
             Next
-
-
-            clos = strt + dv + rc - (tr + it + sl)
-
-            dv = dv + rc
-            tr = tr + it
-
-            Module1.st = "Insert into CommoStockTemp values(?,'" & dp1.Text & "'," & strt & "," & dv & "," & sal & "," & tr & "," & sl & "," & clos & ",'" & sdt & "','" & dp2.Text & "'," & rc & ",'" & ITs & "'," & it & ",'" & OTs & "')"
-
-            Module1.cmd = New OleDb.OleDbCommand(Module1.st, Module1.cn)
-            Module1.cmd.Parameters.AddWithValue("?", cnam.Text)
-            Module1.cmd.ExecuteNonQuery()
 
             Module1.st = "update CommoStockTemp set SDate='" & dp1.Text & "  To  " & dp2.Text & "'"
 

@@ -1,0 +1,232 @@
+Public Class StockRegTests
+    Private Const TableCols = "(SDate TEXT, Opening NUMBER, Received NUMBER, Sale NUMBER, Shortage NUMBER, Closing NUMBER, InTransfer NUMBER, FromCommo TEXT, OutTransfer NUMBER, ToCommo TEXT)"
+
+    ' Two PDS commodities over April and May 2025: opening rows, a lifting (Received), memo sales,
+    ' shortages and transfers between them, with the memos, D.O.s and liftings behind them.
+    ' PHH_RICE closes April at 100+50+2-30-0.5-5 = 116.5 and May at 116.5+40-60-1 = 95.5;
+    ' AAY_RICE closes April at 20-2 = 18 and May at 18-10 = 8.
+    Private Sub Seed(db As TestDb)
+        db.Exec("insert into Commo values('PHH_RICE',20,100,'01-04-2025')")
+        db.Exec("insert into Commo values('AAY_RICE',3,20,'01-04-2025')")
+        db.Exec("create table [PHH_RICE]" & TableCols)
+        db.Exec("create table [AAY_RICE]" & TableCols)
+        For Each row In {"'01-04-2025',100,0,0,0,0,0,'',0,''", "'05-04-2025',0,50,0,0,0,0,'',0,''",
+                         "'10-04-2025',0,0,30,0,0,0,'',0,''", "'15-04-2025',0,0,0,0.5,0,0,'',0,''",
+                         "'20-04-2025',0,0,0,0,0,0,'',5,'AAY_RICE'", "'25-04-2025',0,0,0,0,0,2,'AAY_RICE',0,''",
+                         "'05-05-2025',0,40,0,0,0,0,'',0,''", "'12-05-2025',0,0,60,0,0,0,'',0,''",
+                         "'20-05-2025',0,0,0,1,0,0,'',0,''"}
+            db.Exec("insert into [PHH_RICE] values(" & row & ")")
+        Next
+        For Each row In {"'01-04-2025',20,0,0,0,0,0,'',0,''", "'25-04-2025',0,0,0,0,0,0,'',2,'PHH_RICE'",
+                         "'10-05-2025',0,0,10,0,0,0,'',0,''"}
+            db.Exec("insert into [AAY_RICE] values(" & row & ")")
+        Next
+        db.Exec("insert into MemoMaster values(10001,'10-04-2025','Apr.2025','2nd','D1','B1','NA','T1','','','lock','','Dealer1','Addr1')")
+        db.Exec("insert into MemoMaster values(10002,'12-05-2025','May.2025','2nd','D1','B1','NA','T1','','','lock','','Dealer1','Addr1')")
+        db.Exec("insert into MemoMaster values(10003,'10-05-2025','May.2025','3rd','D2','B2','NA','T2','','','lock','','Dealer2','Addr2')")
+        db.Exec("insert into MemoItem values(10001,'PHH_RICE',30,20,600,0)")
+        db.Exec("insert into MemoItem values(10002,'PHH_RICE',60,20,1200,0)")
+        db.Exec("insert into MemoItem values(10003,'AAY_RICE',10,3,30,0)")
+        db.Exec("insert into DoMaster(DOno,DOdate,DOmonth,GoDown,Commodity,QtyAlloted) values('DO1','01-04-2025','Apr.2025','G1','PHH_RICE',50)")
+        db.Exec("insert into DoMaster(DOno,DOdate,DOmonth,GoDown,Commodity,QtyAlloted) values('DO2','01-05-2025','May.2025','G1','PHH_RICE',45)")
+        db.Exec("insert into DoQtyLifted values('DO1','05-04-2025','10:00','T1',50,100)")
+        db.Exec("insert into DoQtyLifted values('DO2','05-05-2025','10:00','T1',40,80)")
+    End Sub
+
+    ' The answers Tools > Create Stock Register asks for: end date, then keep the opening date.
+    Private ReadOnly Register As String() = {"31-05-2025", ""}
+
+    ' Builds the <C>Temp tables as that menu item does (a Dialogs(Register) must be running).
+    Private Sub CreateRegister()
+        Ui.Raise(New MainMenu().CreateStockRegisterToolStripMenuItem1, "Click")
+    End Sub
+
+    Private Function Form(db As TestDb, from As Date, till As Date) As StockReg
+        Seed(db)
+        CreateRegister()
+        Dim f As New StockReg
+        f.Show()
+        f.dp1.Value = from : f.dp2.Value = till
+        Return f
+    End Function
+
+    ' The rows the last opened report was given.
+    Private Function Report() As DataTable
+        Dim p = Application.OpenForms.OfType(Of SaleReg_PRINT).Last()
+        Return CType(p.CRV1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).Data
+    End Function
+
+    Private Function Pick(t As DataTable, key As String, Optional col As String = "Commodity") As DataRow
+        Return t.Select(col & "='" & key & "'").Single()
+    End Function
+
+    ' Asserts Opening, Received, Total, Sale, Shortage, Closing, InTransfer, OutTransfer.
+    Private Sub Figures(r As DataRow, ParamArray v() As Double)
+        Dim names = {"Opening", "Received", "Total", "Sale", "Shortage", "Closing", "InTransfer", "OutTransfer"}
+        For n = 0 To v.Length - 1
+            Assert.True(Math.Abs(CDbl(r(names(n))) - v(n)) < 0.000001, names(n) & "=" & r(names(n)).ToString)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub CreateStockRegisterCarriesEachDaysClosingIntoTheNext()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Seed(db)
+            CreateRegister()
+            Assert.Contains("Stock Register Successfully Created.", dlg.Text)
+            Dim t = db.Query("select * from [PHH_RICETemp]")
+            Assert.Equal(61, t.Rows.Count)
+            Figures(Pick(t, "01-04-2025", "SDate"), 100, 0, 100, 0, 0, 100, 0, 0)
+            Figures(Pick(t, "20-04-2025", "SDate"), 119.5, 0, 119.5, 0, 0, 114.5, 0, 5)
+            Figures(Pick(t, "25-04-2025", "SDate"), 114.5, 0, 116.5, 0, 0, 116.5, 2, 0)
+            Figures(Pick(t, "01-05-2025", "SDate"), 116.5, 0, 116.5, 0, 0, 116.5, 0, 0)
+            Figures(Pick(t, "31-05-2025", "SDate"), 95.5, 0, 95.5, 0, 0, 95.5, 0, 0)
+            Assert.Equal("AAY_RICE", Pick(t, "20-04-2025", "SDate")("ToCommo"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyReturnSumsTheMonthForEveryCommodity()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/1/2025#, #4/30/2025#)
+            f.cMon.Text = "Apr.2025"
+            Ui.Click(f.periodic)
+            Dim t = Report()
+            Assert.Equal(2, t.Rows.Count)
+            Figures(Pick(t, "PHH_RICE"), 100, 50, 152, 30, 0.5, 116.5, 2, 5)
+            Figures(Pick(t, "AAY_RICE"), 20, 0, 20, 0, 0, 18, 0, 2)
+            Assert.Equal("50.00000", Pick(t, "PHH_RICE")("FromDate"))
+            Assert.StartsWith("01-04-2025 To 30-04-2025", Pick(t, "PHH_RICE")("SDate").ToString)
+            Assert.Equal("2", f.co.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WeeklyReturnOpensWithTheClosingBeforeTheWeek()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #5/5/2025#, #5/11/2025#)
+            f.cMon.Text = "May.2025" : f.cWee.Text = "2nd"
+            Ui.Click(f.weekly)
+            Dim t = Report()
+            Figures(Pick(t, "PHH_RICE"), 116.5, 40, 156.5, 0, 0, 156.5)
+            Figures(Pick(t, "AAY_RICE"), 18, 0, 18, 10, 0, 8)
+            Assert.EndsWith("(May.2025 2nd)", Pick(t, "AAY_RICE")("SDate").ToString)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StockRegisterListsEachDayOfTheCommodity()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/28/2025#, #5/6/2025#)
+            f.cnam.Text = "PHH_RICE"
+            Ui.Click(f.stock)
+            Dim t = Report()
+            Assert.Equal(9, t.Rows.Count)
+            Figures(Pick(t, "28-04-2025", "SDate"), 116.5, 0, 116.5, 0, 0, 116.5)
+            Figures(Pick(t, "05-05-2025", "SDate"), 116.5, 40, 156.5, 0, 0, 156.5)
+            Assert.Equal("9", f.co.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MonthwiseStockOpensEachMonthWithThePreviousClosing()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/1/2025#, #5/31/2025#)
+            f.cnam.Text = "PHH_RICE"
+            Ui.Click(f.yearly)
+            Dim t = Report()
+            Figures(Pick(t, "Apr.2025", "FromDate"), 100, 50, 152, 30, 0.5, 116.5, 2, 5)
+            Figures(Pick(t, "May.2025", "FromDate"), 116.5, 40, 156.5, 60, 1, 95.5, 0, 0)
+        End Using
+    End Sub
+
+    ' Received = lifted against the month's D.O.s + transfers in; Total = the month's allotment;
+    ' Sale = the month's memos + transfers out. The last month is figured like the others.
+    <Fact>
+    Public Sub MonthlyBasedYearlyStockTakesLiftingsAllotmentsAndMemosOfEachMonth()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/1/2025#, #5/31/2025#)
+            db.Exec("insert into CommoYear values('PHH_RICE',0,100,'01-04-2025')")
+            f.cnam.Text = "PHH_RICE"
+            Ui.Click(f.monthly)
+            Dim t = Report()
+            Assert.Equal(2, t.Rows.Count)
+            Figures(Pick(t, "Apr.2025", "FromDate"), 100, 52, 50, 35, 0.5, 116.5, 2, 5)
+            Figures(Pick(t, "May.2025", "FromDate"), 116.5, 40, 45, 60, 1, 95.5, 0, 0)
+        End Using
+    End Sub
+
+    ' Opening comes from CommoMonth; each run stores its closing as the next month's opening.
+    ' Sales go by block: the first block's into Sale, the second's into Total.
+    <Fact>
+    Public Sub ReceiptAndDeliveryOfMonthCarriesItsClosingToTheNextMonth()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/1/2025#, #4/30/2025#)
+            db.Exec("insert into CommoMonth values('PHH_RICE',0,100,'01-04-2025')")
+            db.Exec("insert into CommoMonth values('AAY_RICE',0,20,'01-04-2025')")
+            f.cMon.Text = "Apr.2025"
+            Ui.Click(f.newNewMonth)
+            Figures(Pick(Report(), "PHH_RICE"), 100, 50, 0, 30, 0, 120)
+            Assert.Equal(120.0, db.Scalar("select OpeningQty from CommoMonth where Commodity='PHH_RICE' and OpeningDate='01-05-2025'"))
+            f.dp1.Value = #5/1/2025# : f.dp2.Value = #5/31/2025# : f.cMon.Text = "May.2025"
+            Ui.Click(f.newNewMonth)
+            Dim t = Report()
+            Figures(Pick(t, "PHH_RICE"), 120, 40, 0, 60, 0, 100)
+            Figures(Pick(t, "AAY_RICE"), 20, 0, 10, 0, 0, 10)
+            Assert.Equal("45.00000", Pick(t, "PHH_RICE")("FromDate"))
+            Assert.Equal("DO2, ", Pick(t, "PHH_RICE")("FromCommo"))
+            Assert.Equal("020101", Pick(t, "PHH_RICE")("ToCommo"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShortageEntryOpensTheShortageForm()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f As New StockReg
+            f.Show()
+            Ui.Click(f.shortag)
+            Assert.Single(Application.OpenForms.OfType(Of Shortage))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheGridToReportXls()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/30/2025#, #5/1/2025#)
+            f.cnam.Text = "PHH_RICE"
+            Ui.Click(f.stock)
+            Ui.Click(f.exp_excel)
+            Dim lines = IO.File.ReadAllLines("report.xls")
+            Assert.StartsWith("SDate" & vbTab & "OpeningQty" & vbTab & "ReceivedQty", lines(0))
+            Assert.Equal(3, lines.Length)
+            Assert.StartsWith("01-05-2025" & vbTab & "116.50000", lines(2))
+            Assert.Contains("report.xls", dlg.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SumAddsTheSelectedCells()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            Dim f = Form(db, #4/1/2025#, #4/30/2025#)
+            f.cMon.Text = "Apr.2025"
+            Ui.Click(f.periodic)
+            f.dg1.ClearSelection()
+            f.dg1(1, 0).Selected = True
+            f.dg1(1, 1).Selected = True
+            Ui.Click(f.dgSum)
+            Dim s = Application.OpenForms.OfType(Of Sum_Display).Single()
+            Assert.EndsWith("Total:(2) = 120", s.t1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WeekListComesFromTheMemos()
+        Using db As New TestDb
+            Seed(db)
+            Dim f As New StockReg
+            f.Show()
+            Ui.Click(f.cWee)
+            Assert.Equal({"2nd", "3rd"}, f.cWee.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray)
+        End Using
+    End Sub
+End Class
