@@ -229,4 +229,196 @@ Public Class StockRegTests
             Assert.Equal({"2nd", "3rd"}, f.cWee.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray)
         End Using
     End Sub
+
+    ' ---- NonStockReg (Non-PDS > Stock Register) ----
+    ' Two non-PDS commodities over April and May 2025. SOAP closes April at
+    ' 200+100+5-50-2-10 = 243 and May at 243+30-80 = 193; OIL closes May at 40-15 = 25.
+    Private Function NonForm(db As TestDb, from As Date, till As Date) As NonStockReg
+        db.Exec("insert into NonCommo values('SOAP',10,200,'01-04-2025','Pcs')")
+        db.Exec("insert into NonCommo values('OIL',50,40,'01-04-2025','Ltr')")
+        For Each c In {"SOAP", "OIL"}
+            db.Exec("create table [" & c & "]" & TableCols)
+        Next
+        For Each row In {"'01-04-2025',200,0,0,0,0,0,'',0,''", "'05-04-2025',0,100,0,0,0,0,'',0,''",
+                         "'10-04-2025',0,0,50,0,0,0,'',0,''", "'15-04-2025',0,0,0,2,0,0,'',0,''",
+                         "'20-04-2025',0,0,0,0,0,0,'',10,'OIL'", "'25-04-2025',0,0,0,0,0,5,'OIL',0,''",
+                         "'05-05-2025',0,30,0,0,0,0,'',0,''", "'12-05-2025',0,0,80,0,0,0,'',0,''"}
+            db.Exec("insert into [SOAP] values(" & row & ")")
+        Next
+        db.Exec("insert into [OIL] values('01-04-2025',40,0,0,0,0,0,'',0,'')")
+        db.Exec("insert into [OIL] values('12-05-2025',0,0,15,0,0,0,'',0,'')")
+        ' Non-PDS > Create Stock Register builds the <C>Temp tables up to today.
+        Ui.Raise(New MainMenu().CreateStockRegisterToolStripMenuItem, "Click")
+        Dim f As New NonStockReg
+        f.Show()
+        f.dp1.Value = from : f.dp2.Value = till
+        Return f
+    End Function
+
+    Private Function Grid(f As NonStockReg) As DataTable
+        Return CType(f.dg1.DataSource, DataSet).Tables("cha")
+    End Function
+
+    <Fact>
+    Public Sub NonPdsPeriodicReportSumsThePeriodAndPrintsIt()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = NonForm(db, #4/1/2025#, #4/30/2025#)
+            Ui.Click(f.periodic)
+            Assert.Equal("243.000", Pick(Grid(f), "SOAP")("ClosingQty"))
+            Ui.Click(f.perrepo)
+            Dim t = Report()
+            Figures(Pick(t, "SOAP"), 200, 100, 305, 50, 2, 243, 5, 10)
+            Figures(Pick(t, "OIL"), 40, 0, 40, 0, 0, 40)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NonPdsWeeklyReportOpensWithTheClosingBeforeTheWeekAndPrintsIt()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = NonForm(db, #5/5/2025#, #5/11/2025#)
+            f.cMon.Text = "May.2025" : f.cWee.Text = "2nd"
+            Ui.Click(f.weekly)
+            Assert.Equal("May.2025, 2nd", Pick(Grid(f), "SOAP")("Week"))
+            Ui.Click(f.weerepo)
+            Figures(Pick(Report(), "SOAP"), 243, 30, 273, 0, 0, 273)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NonPdsStockRegisterListsEachDayAndPrintsIt()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = NonForm(db, #4/30/2025#, #5/5/2025#)
+            f.cnam.Text = "SOAP"
+            Ui.Click(f.stock)
+            Assert.Equal("6", f.co.Text)
+            Ui.Click(f.stoclrepo)
+            Dim t = Report()
+            Assert.Equal(6, t.Rows.Count)
+            Figures(Pick(t, "30-04-2025", "SDate"), 243, 0, 243, 0, 0, 243)
+            Figures(Pick(t, "05-05-2025", "SDate"), 243, 30, 273, 0, 0, 273)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NonPdsYearlyReportOpensEachMonthWithThePreviousClosingAndPrintsIt()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = NonForm(db, #4/1/2025#, #5/31/2025#)
+            f.cnam.Text = "SOAP"
+            Ui.Click(f.yearly)
+            Ui.Click(f.yearrepo)
+            Dim t = Report()
+            Figures(Pick(t, "Apr.2025", "FromDate"), 200, 100, 305, 50, 2, 243, 5, 10)
+            Figures(Pick(t, "May.2025", "FromDate"), 243, 30, 273, 80, 0, 193, 0, 0)
+            Figures(Pick(t, "Jun.2025", "FromDate"), 193, 0, 193, 0, 0, 193)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NonPdsExportWritesTheGridToReportXls()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = NonForm(db, #4/1/2025#, #4/30/2025#)
+            Ui.Click(f.periodic)
+            Ui.Click(f.exp_excel)
+            Dim lines = IO.File.ReadAllLines("report.xls")
+            Assert.StartsWith("Commodity" & vbTab & "OpeningQty", lines(0))
+            Assert.Equal({"OIL", "SOAP"}, lines.Skip(1).Select(Function(l) l.Split(vbTab)(0)).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NonPdsSumAddsTheSelectedCells()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = NonForm(db, #4/1/2025#, #4/30/2025#)
+            Ui.Click(f.periodic)
+            f.dg1.ClearSelection()
+            f.dg1(10, 0).Selected = True
+            f.dg1(10, 1).Selected = True
+            Ui.Click(f.dgSum)
+            Assert.EndsWith("Total:(2) = 283", Application.OpenForms.OfType(Of Sum_Display).Single().t1.Text)
+        End Using
+    End Sub
+
+    ' ---- TransferQ (Transfer > Normal To Additional) ----
+    ' Load throws on the RationAddi DSN (no OLE DB provider named) before it fills anything, which
+    ' leaves Mono's form half-made: the form is created and driven without Show.
+    Private Function TransferForm(db As TestDb) As TransferQ
+        db.Exec("insert into TransferQty values(6,'02-04-2025','10:00:00','PHH_RICE','PHH_RICE',1.5)")
+        db.Exec("insert into TransferQty values(7,'03-04-2025','11:00:00','AAY_RICE','AAY_RICE',2.3525)")
+        Return New TransferQ
+    End Function
+
+    <Fact>
+    Public Sub TransferSaveReportsTheUnreachableAdditionalDatabaseAndChangesNothing()
+        Using db As New TestDb, dlg As New Dialogs
+            db.Exec("insert into Commo values('PHH_RICE',20,100,'01-04-2025')")
+            db.Exec("create table [PHH_RICE]" & TableCols)
+            db.Exec("insert into [PHH_RICE] values('01-04-2025',100,0,0,0,0,0,'',0,'')")
+            Dim f = TransferForm(db)
+            f.tranNo.Text = "8" : f.cnamF.Text = "PHH_RICE" : f.cnamT.Text = "PHH_RICE"
+            f.tdat.Value = #4/1/2025# : f.qty11.Text = "2" : f.qty21.Text = "35" : f.qty31.Text = "250"
+            Ui.Click(f.lsave)
+            Assert.Contains("Commodity already present.", dlg.Text)
+            Assert.Equal(0.0, db.Scalar("select OutTransfer from [PHH_RICE]"))
+            Assert.Equal(2L, db.Scalar("select count(*) from TransferQty"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferShowListsTransfersWithTheirTotalInQtlKgGrm()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = TransferForm(db)
+            Ui.Click(f.lshow)
+            Assert.Equal("2", f.co.Text)
+            Assert.Equal({"3", "85", "250"}, {f.totqty11.Text, f.totqty21.Text, f.totqty31.Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferNewTransferProposesTheNextNumber()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = TransferForm(db)
+            f.qty11.Text = "5"
+            Ui.Click(f.tnew)
+            Assert.Equal("8", f.tranNo.Text)
+            Assert.Equal("0", f.qty11.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferPickingARowLoadsTheTransferForDeletion()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = TransferForm(db)
+            Ui.Click(f.lshow)
+            Ui.Raise(f.dg1, "CellClick", New DataGridViewCellEventArgs(0, 1))
+            Assert.Equal({"7", "AAY_RICE", "2", "35", "250"},
+                         {f.tranNo.Text, f.cnamF.Text, f.qty11.Text, f.qty21.Text, f.qty31.Text})
+            Assert.Equal(#4/3/2025#, f.tdat.Value.Date)
+            Assert.False(f.qty11.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferSumAddsTheSelectedQuantities()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = TransferForm(db)
+            Ui.Click(f.lshow)
+            f.dg1.ClearSelection()
+            f.dg1(5, 0).Selected = True
+            f.dg1(5, 1).Selected = True
+            Ui.Click(f.dgSum)
+            Assert.EndsWith("Total:(2) = 3.8525", Application.OpenForms.OfType(Of Sum_Display).Single().t1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TransferExportWritesTheTransfersToReportXls()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = TransferForm(db)
+            Ui.Click(f.lshow)
+            Ui.Click(f.exp_excel)
+            Dim lines = IO.File.ReadAllLines("report.xls")
+            Assert.Equal("TranNo" & vbTab & "SDate" & vbTab & "STime" & vbTab & "NormFromCommodity" & vbTab & "NormToCommodity" & vbTab & "Qty", lines(0))
+            Assert.Equal("7" & vbTab & "03-04-2025" & vbTab & "11:00:00" & vbTab & "AAY_RICE" & vbTab & "AAY_RICE" & vbTab & "2.3525", lines(2))
+        End Using
+    End Sub
 End Class
