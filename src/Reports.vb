@@ -191,3 +191,11 @@ Public Class NonsaleRegAllSale
     Inherits ReportClass
     Public Overrides Property ResourceName() As String = "NonsaleRegAllSale.rpt"
 End Class
+
+''' <summary>
+''' The report of IndentReg's "Display Schemewise Rebate" (type "schemeRebate"): the D.O.s of the period.
+''' </summary>
+Public Class cr2_SchemewiseRebate
+    Inherits ReportClass
+    Public Overrides Property ResourceName() As String = "cr2_SchemewiseRebate.rpt"
+End Class

@@ -305,6 +305,14 @@ Public Class SaleReg_PRINT
                 Dim cry As New cr2_SchemewiseAmount
                 cry.SetDataSource(pds.Tables("INV"))
                 CRV1.ReportSource = cry
+            ElseIf type = "schemeRebate" Then
+                st = stPrint
+                adp = New OleDbDataAdapter(st, cn)
+                pds = New DataSet
+                Dim a As Integer = adp.Fill(pds, "INV")
+                Dim cry As New cr2_SchemewiseRebate
+                cry.SetDataSource(pds.Tables("INV"))
+                CRV1.ReportSource = cry
             ElseIf type = "period" Then
                 st = stPrint
                 adp = New OleDbDataAdapter(st, cn)

@@ -349,6 +349,10 @@ Public Class IndentRegTests
                 p.Close()
             Next
             Assert.Equal("schemeAmount", type)
+            Ui.Click(g.Button5)
+            Dim q = Application.OpenForms.OfType(Of SaleReg_PRINT)().Last()
+            Assert.IsType(Of cr2_SchemewiseRebate)(q.CRV1.ReportSource)
+            Assert.Equal(1, CType(q.CRV1.ReportSource, cr2_SchemewiseRebate).Data.Rows.Count)
         End Using
     End Sub
 
