@@ -72,6 +72,11 @@ Public Class TestDb
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            Directory.Delete(Folder, True)
+        Catch ex As IOException
+        End Try
     End Sub
 End Class
 
