@@ -12,7 +12,7 @@ Public Class AdvisedEntry
     Dim bl As String
     Dim iArr() As dupItem
     Dim sorF, tarF As String
-    Dim drive As String
+    Dim drive As String = Application.StartupPath.Substring(0, 2)
 
     Private Sub AdvisedEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         mon(1) = "Apr."
@@ -425,7 +425,7 @@ Public Class AdvisedEntry
                 Exit Sub
             End If
 
-            Dim mo, we, dco As String
+            Dim mo, we, dco As String, saved As Integer
 
             For i = 0 To ds1.Tables("cha").Rows.Count - 1
 
@@ -463,6 +463,7 @@ Public Class AdvisedEntry
                         cmd.Parameters.AddWithValue("?", cSCF.Text)
                         cmd.Parameters.AddWithValue("?", bl)
                         cmd.ExecuteNonQuery()
+                        saved = saved + 1
                     End If
 
                 Next
@@ -470,7 +471,7 @@ Public Class AdvisedEntry
             Next
 
 
-            MsgBox("Save Successfully. No=" & p - 1)
+            MsgBox("Save Successfully. No=" & saved)
         Catch ex As Exception
             MsgBox(" Already Exist Advice List of the Week." & ex.ToString)
         Finally

@@ -32,9 +32,15 @@ CREATE TABLE MemoMaster (MemoNo NUMBER PRIMARY KEY, MemoDate TEXT COLLATE NOCASE
   Dname TEXT COLLATE NOCASE, Daddress TEXT COLLATE NOCASE);
 CREATE TABLE MemoItem (MemoNo NUMBER, Commodity TEXT COLLATE NOCASE, Qty NUMBER, Rate NUMBER, Amount NUMBER, Bag NUMBER);
 CREATE TABLE MemoItemTem (Commodity TEXT COLLATE NOCASE, Qty NUMBER, Rate NUMBER, Amount NUMBER, Bag NUMBER);
--- Advice lists. The 9-value insert (AdvisedEntry.vb:455, NonAdvisedEntry.vb:395) is kept;
--- showItem's Rate/Amount have no column (adding them would break every save).
--- FromDate holds cSCF ("NA" or order no. & date); ToDate is always 'NA'.
+-- Advice lists: plain tables, settled for the visible jobs. They insert 9 values by position
+-- (Save for Cash Memo, AdvisedEntry.vb:455, NonAdvisedEntry.vb:395), update Qty/NoOfWeek (Adjust),
+-- delete (AdvisedList) and read the rest by name. showItem's Rate and Amount (AdvisedEntry.vb:517,
+-- AdvisedList.vb:52, NonAdvisedEntry.vb:452) get no column: no visible job reaches showItem (never
+-- called, or only from AdvisedList's orphan Button2_Click), and its unqualified Block is ambiguous
+-- between this table and dealer, so no column or view would make it run.
+-- FromDate holds cSCF ("NA" or order no. & date; cdate gives NULL for those, so AdvisedList's
+-- period list skips them); ToDate is always 'NA'. The key makes a second save of a week fail
+-- ("Already Exist Advice List of the Week.").
 CREATE TABLE MemoAdvItem (forMonth TEXT COLLATE NOCASE, forWeek TEXT COLLATE NOCASE, DealerCode TEXT COLLATE NOCASE,
   Commodity TEXT COLLATE NOCASE, Qty NUMBER, NoOfWeek NUMBER, FromDate TEXT COLLATE NOCASE,
   Block TEXT COLLATE NOCASE, ToDate TEXT COLLATE NOCASE, UNIQUE (forMonth, forWeek, DealerCode, Commodity));

@@ -20,7 +20,8 @@ Public Class NonAdvisedEntry
     ''' </summary>
     Dim dsAdv As New DataSet
     Dim iArr() As NondupItem
-    Dim sorF, tarF, drive As String
+    Dim sorF, tarF As String
+    Dim drive As String = Application.StartupPath.Substring(0, 2)
 
 
     Private Sub AdvisedEntry_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -357,6 +358,7 @@ Public Class NonAdvisedEntry
         If cMon.Text = "" Or cWee.Text = "" Or dblo.Text = "" Then MsgBox("Empty Week Data.") : Exit Sub
         cn.Open()
         forCashMemo.Enabled = False
+        Dim saved As Integer
         Try
             st = "select * from NonMemoAdvItemTemTem"
             adp = New OleDbDataAdapter(st, cn)
@@ -402,11 +404,12 @@ Public Class NonAdvisedEntry
                         cmd.Parameters.AddWithValue("@IndentNoDate", cSCF.Text)
                         cmd.Parameters.AddWithValue("@Block", bl)
                         cmd.ExecuteNonQuery()
+                        saved = saved + 1
                     End If
 
                 Next k
             Next i
-            MsgBox("Save Successfully. No=" & p - 1)
+            MsgBox("Save Successfully. No=" & saved)
 
         Catch ex As Exception
             MsgBox(" Already Exist Advice List of the Week." + ex.ToString)
