@@ -198,6 +198,9 @@ Public Class AdvisedEntry
             dsPri = New DataSet
             dg1.DataSource = dsPri
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
 
             co.Text = r
             dg1.DataSource = dsPri
@@ -207,7 +210,7 @@ Public Class AdvisedEntry
                 MsgBox("No Record Available.")
             End If
 
-            Dim row As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
+            Dim row As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 2)
             Dim sum As Double = 0, s As Double = 0, kk As Integer
 
             row.Cells(1).Value = "  TOTAL ="
@@ -654,6 +657,9 @@ Public Class AdvisedEntry
             adp = New OleDbDataAdapter(st, cn)
             dsPri = New DataSet
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
 
             co.Text = r
             dg1.DataSource = dsPri
@@ -663,7 +669,7 @@ Public Class AdvisedEntry
                 MsgBox("No Record Available.")
             End If
 
-            Dim row As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
+            Dim row As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 2)
             Dim s As Double = 0
 
             sum = 0.0
@@ -694,7 +700,7 @@ Public Class AdvisedEntry
 
             Dim ok As Double = 0
 
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 ok = 0.0
                 For p = 5 To dg1.ColumnCount - 2
                     Try

@@ -445,6 +445,9 @@ Public Class AdvisedList
             adp = New OleDbDataAdapter(st, cn)
             dsPri = New DataSet
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = dsPri
             dg1.DataMember = "cha"
@@ -453,9 +456,8 @@ Public Class AdvisedList
                 MsgBox("No Record Available.")
             End If
 
-            ' The last grid row is the empty new-row placeholder, not a data row, and it is reused
-            ' to show the column totals.
-            Dim newRow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
+            ' The blank row added after the fill shows the column totals.
+            Dim newRow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 2)
             Dim tA, tV As Double
             newRow.Cells(4).Value = "  TOTAL ="
             dg1.Columns(0).Width = 55
@@ -471,7 +473,7 @@ Public Class AdvisedList
                 For p = 0 To dg1.RowCount - 1
                     Try
                         ' Commodity cells a dealer has no quantity for hold DBNull, whose text is
-                        ' empty. Cells of the placeholder row hold Nothing, and the empty catch
+                        ' empty. Cells of the grid's new-row line hold Nothing, and the empty catch
                         ' skips them.
                         If Not dg1.Rows(p).Cells(i).Value.ToString = "" Then
                             tV = tV + Val(dg1.Rows(p).Cells(i).Value.ToString)
@@ -488,7 +490,7 @@ Public Class AdvisedList
             Dim tR, tW As Double
             ' This loop also reaches the TOTAL row, whose commodity cells already hold the column
             ' totals, so its TotalQty becomes the grand total.
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 tA = 0
                 tV = 0
                 tR = 0
@@ -685,6 +687,9 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
             adp = New OleDbDataAdapter(st, cn)
             dsPri = New DataSet
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = dsPri
             dg1.DataMember = "cha"
@@ -693,7 +698,7 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
                 MsgBox("No Record Available.")
             End If
 
-            Dim newRow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
+            Dim newRow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 2)
             Dim tA, tV As Double
             newRow.Cells(4).Value = "  TOTAL ="
             dg1.Columns(0).Width = 55
@@ -719,7 +724,7 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
             tA = 0
             tV = 0
 
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 tA = 0
                 tV = 0
 
@@ -757,6 +762,9 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
             adp = New OleDbDataAdapter(st, cn)
             dsPri = New DataSet
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = dsPri
             dg1.DataMember = "cha"
@@ -767,7 +775,7 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
 
             ' This reloads whatever MemoAdvItemTem the last ShowAL or showAll run left, without
             ' rebuilding it.
-            Dim newRow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 1)
+            Dim newRow As DataGridViewRow = dg1.Rows(dg1.Rows.Count - 2)
             Dim tA, tV As Double
             newRow.Cells(4).Value = "  TOTAL ="
             dg1.Columns(0).Width = 55
@@ -793,7 +801,7 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
             tA = 0
             tV = 0
 
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 tA = 0
                 tV = 0
 

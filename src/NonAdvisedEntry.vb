@@ -168,15 +168,17 @@ Public Class NonAdvisedEntry
             dsPri = New DataSet
             dg1.DataSource = dsPri
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = dsPri
             dg1.DataMember = "cha"
 
             If (r = 0) Then MsgBox("No Record Available.")
 
-            ' The last grid row is the empty new-row line, which is reused to show the column
-            ' totals.
-            Dim lastCount As Integer = dg1.Rows.Count - 1
+            ' The blank row added after the fill shows the column totals.
+            Dim lastCount As Integer = dg1.Rows.Count - 2
             Dim lastRow As DataGridViewRow = dg1.Rows(lastCount)
             Dim tQty As Double = 0.0 : Dim dd As Double = 0.0
             lastRow.Cells(1).Value = "  TOTAL ="
@@ -587,11 +589,14 @@ Public Class NonAdvisedEntry
             adp = New OleDbDataAdapter(st, cn)
             dsPri = New DataSet
             r = adp.Fill(dsPri, "cha")
+            ' A blank row of the table holds the totals, just above the grid's new-row line
+            ' (Mono's grid cannot take values on that line, where they stood before).
+            dsPri.Tables("cha").Rows.Add()
             co.Text = r
             dg1.DataSource = dsPri : dg1.DataMember = "cha"
             If r = 0 Then MsgBox("No Record Available.")
 
-            Dim lastCount As Integer = dg1.Rows.Count - 1
+            Dim lastCount As Integer = dg1.Rows.Count - 2
             Dim lastRow As DataGridViewRow = dg1.Rows(lastCount)
             Dim tQty As Double = 0.0 : Dim dd As Double = 0.0
             lastRow.Cells(4).Value = "  TOTAL ="
@@ -613,7 +618,7 @@ Public Class NonAdvisedEntry
             dd = 0.0
             ' The totals row is included, so its TotalQty becomes the sum of the column totals
             ' written above. The column totals must therefore be filled before this loop runs.
-            For i = 0 To dg1.RowCount - 1
+            For i = 0 To dg1.RowCount - 2
                 dd = 0.0
                 ' Columns 0 to 4 are month, week, block, dealer code and name, and TotalQty was
                 ' added last. This loop stops one short of it and leaves p on the TotalQty index.
