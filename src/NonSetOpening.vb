@@ -8,17 +8,6 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class NonSetOpening
 
-    ''' <summary>
-    ''' The name becomes a table name and part of column names, so only letters, digits and _.
-    ''' </summary>
-    Private Function validName(ByVal name As String) As Boolean
-        If name = "" Then Return False
-        For Each ch As Char In name
-            If Not (Char.IsLetterOrDigit(ch) Or ch = "_"c) Then Return False
-        Next
-        Return True
-    End Function
-
     Private Sub NonSetOpening_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             st = "select Commodity from NonCommo order by Commodity"
@@ -68,7 +57,7 @@ Public Class NonSetOpening
             MsgBox("Empty Commodity, Rate, Unit or Opening Quantity.")
             Exit Sub
         End If
-        If Not validName(c) Then
+        If Not SetOpening.validName(c) Then
             MsgBox("Invalid Commodity Name. Use letters, digits and _ only.")
             Exit Sub
         End If
@@ -142,10 +131,10 @@ Public Class NonSetOpening
             ds1 = New DataSet
             NONnoOfField = 2 * adp.Fill(ds1, "cha")
             If r = 0 Then
-                addColumn("alter table NonSaleReg add column [" & c & "_Qty] number")
-                addColumn("alter table NonSaleReg add column [" & c & "_Amount] number")
-                widen("NonSaleRegHead", 1)
-                widen("NonSaleRegSumm", 3)
+                SetOpening.addColumn("alter table NonSaleReg add column [" & c & "_Qty] number")
+                SetOpening.addColumn("alter table NonSaleReg add column [" & c & "_Amount] number")
+                SetOpening.widen("NonSaleRegHead", 1, NONnoOfField)
+                SetOpening.widen("NonSaleRegSumm", 3, NONnoOfField)
             End If
             MsgBox(" Successfully Opening Balance Saved.")
         Catch ex As Exception
@@ -155,35 +144,6 @@ Public Class NonSetOpening
         End Try
         NonSetOpening_Load(sender, e)
         shows_Click(sender, e)
-    End Sub
-
-    ''' <summary>
-    ''' An existing column fails to add; that error is ignored.
-    ''' </summary>
-    Private Sub addColumn(ByVal sql As String)
-        Try
-            cmd = New OleDbCommand(sql, cn)
-            cmd.ExecuteNonQuery()
-        Catch ex As Exception
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Adds text columns to tbl until it holds fixedCols + NONnoOfField columns, named as
-    ''' NonSaleRegSumm names them (tQty1, tAmount1, ...).
-    ''' </summary>
-    Private Sub widen(ByVal tbl As String, ByVal fixedCols As Integer)
-        Try
-            Dim dsw As New DataSet
-            adp = New OleDbDataAdapter("select * from " & tbl & " where 1=0", cn)
-            adp.Fill(dsw, "cha")
-            For k As Integer = dsw.Tables("cha").Columns.Count To fixedCols + NONnoOfField - 1
-                Dim v As Integer = k - fixedCols
-                Dim n As String = IIf(v Mod 2 = 0, "tQty", "tAmount") & (v \ 2 + 1)
-                addColumn("alter table " & tbl & " add column [" & n & "] text")
-            Next
-        Catch ex As Exception
-        End Try
     End Sub
 
     Private Sub shows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles shows.Click

@@ -11,7 +11,7 @@ Public Class SetOpening
     ''' <summary>
     ''' The name becomes a table name and part of column names, so only letters, digits and _.
     ''' </summary>
-    Private Function validName(ByVal name As String) As Boolean
+    Friend Shared Function validName(ByVal name As String) As Boolean
         If name = "" Then Return False
         For Each ch As Char In name
             If Not (Char.IsLetterOrDigit(ch) Or ch = "_"c) Then Return False
@@ -143,8 +143,8 @@ Public Class SetOpening
                 addColumn("alter table SaleReg add column [" & c & "_Qty] number")
                 addColumn("alter table SaleReg add column [" & c & "_Amount] number")
                 addColumn("alter table checkReg add column [" & c & "] text")
-                widen("SaleRegHead", 1)
-                widen("SaleRegSumm", 3)
+                widen("SaleRegHead", 1, noOfField)
+                widen("SaleRegSumm", 3, noOfField)
             End If
             MsgBox(" Successfully Opening Balance Saved.")
             ' CommoYear (Commodity, 0, OpeningQty, OpeningDate), as CommoMonth: the opening of
@@ -175,7 +175,7 @@ Public Class SetOpening
     ''' <summary>
     ''' An existing column fails to add; that error is ignored.
     ''' </summary>
-    Private Sub addColumn(ByVal sql As String)
+    Friend Shared Sub addColumn(ByVal sql As String)
         Try
             cmd = New OleDbCommand(sql, cn)
             cmd.ExecuteNonQuery()
@@ -184,15 +184,15 @@ Public Class SetOpening
     End Sub
 
     ''' <summary>
-    ''' Adds text columns to tbl until it holds fixedCols + noOfField columns, named as
-    ''' NonSaleRegSumm names its own (tQty1, tAmount1, ...).
+    ''' Adds text columns to tbl until it holds fixedCols + width columns (width: noOfField, or
+    ''' NONnoOfField for the Non-PDS tables), named as NonSaleRegSumm names its own (tQty1, tAmount1, ...).
     ''' </summary>
-    Private Sub widen(ByVal tbl As String, ByVal fixedCols As Integer)
+    Friend Shared Sub widen(ByVal tbl As String, ByVal fixedCols As Integer, ByVal width As Integer)
         Try
             Dim dsw As New DataSet
             adp = New OleDbDataAdapter("select * from " & tbl & " where 1=0", cn)
             adp.Fill(dsw, "cha")
-            For k As Integer = dsw.Tables("cha").Columns.Count To fixedCols + noOfField - 1
+            For k As Integer = dsw.Tables("cha").Columns.Count To fixedCols + width - 1
                 Dim v As Integer = k - fixedCols
                 Dim n As String = IIf(v Mod 2 = 0, "tQty", "tAmount") & (v \ 2 + 1)
                 addColumn("alter table " & tbl & " add column [" & n & "] text")
