@@ -134,6 +134,7 @@ Public Class AdvisedList
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim f As SetOpening = New SetOpening()
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -263,6 +264,7 @@ Public Class AdvisedList
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim f As AdvisedEntry = New AdvisedEntry()
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub Label38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

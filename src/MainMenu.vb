@@ -11,6 +11,8 @@ Public Class MainMenu
     Private Sub COMPANYToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COMPANYToolStripMenuItem.Click
         Dim c As DealerMR = New DealerMR
         c.ShowDialog()
+        ' A closed modal form is only hidden: disposed here, not later by the finalizer.
+        c.Dispose()
     End Sub
 
     Private Sub MainMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -50,6 +52,7 @@ Public Class MainMenu
             End If
             ' Shows uuname as it stands once the modal login dialog has closed.
             use.Text = "Current User : " & uuname
+            login.Dispose()
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -58,6 +61,7 @@ Public Class MainMenu
     Private Sub UserHandleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserHandleToolStripMenuItem.Click
         Dim u As userHandle = New userHandle
         u.ShowDialog()
+        u.Dispose()
     End Sub
 
     Private Sub SupportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SupportToolStripMenuItem.Click
@@ -73,6 +77,7 @@ Public Class MainMenu
     Private Sub DataBackupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataBackupToolStripMenuItem.Click
         Dim u As New backup
         u.ShowDialog()
+        u.Dispose()
     End Sub
 
     ''' <summary>
