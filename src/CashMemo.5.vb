@@ -257,12 +257,12 @@ Partial Public Class CashMemo
             cmd = New OleDbCommand(st, cn)
             Dim p1 As Integer = cmd.ExecuteNonQuery
 
-            ' This statement has 12 ? markers, bound by position to the 12 AddWithValue calls
-            ' below, so keep both lists in the same order. The status column is always reset to
-            ' 'unlock'.
+            ' This statement has 13 ? markers, bound by position to the 13 AddWithValue calls
+            ' below, so keep both lists in the same order. The status column keeps the memo's own
+            ' status, read above, so a posted (locked) memo is not posted again.
             st = "INSERT INTO MemoMaster VALUES(" & (busi.Text * 10000 + cNo.Text) & ",?,?,?," & _
                 "?,?,?,?," & _
-                 "?,?,'unlock',?,?," & _
+                 "?,?,?,?,?," & _
                  "?)"
 
             cmd = New OleDbCommand(st, cn)
@@ -275,6 +275,7 @@ Partial Public Class CashMemo
             cmd.Parameters.AddWithValue("?", ctno.Text.Trim)
             cmd.Parameters.AddWithValue("?", depoche.Text.Trim)
             cmd.Parameters.AddWithValue("?", depoDat.Text)
+            cmd.Parameters.AddWithValue("?", ds.Tables("cha").Rows(0).Item(10).ToString)
             cmd.Parameters.AddWithValue("?", rema.Text)
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", dadd.Text)

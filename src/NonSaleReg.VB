@@ -181,16 +181,19 @@ Public Class NonSaleReg
 
             For i = 0 To r1 - 1
 
+                ' The insert below takes these in SaleRegTemp's column order, not by their names:
+                ' MonthWeek fills DealerCode, DealerNameAdd MonthWeek, DealerAddress Truck, Truck
+                ' DealerName and NoOfHead DealerAddress.
                 Dim DealerCode As String = ds11.Tables("cha").Rows(i).Item(0).ToString
                 Dim MemoDate As String = ds11.Tables("cha").Rows(i).Item(1).ToString
                 Dim MonthWeek As String = ds11.Tables("cha").Rows(i).Item(4).ToString
-                Dim IndentNoDate As String = ds11.Tables("cha").Rows(i).Item(4).ToString
+                Dim IndentNoDate As String = ds11.Tables("cha").Rows(i).Item(6).ToString
                 Dim DealerNameAdd As String = ds11.Tables("cha").Rows(i).Item(2).ToString + ", " + ds11.Tables("cha").Rows(i).Item(3).ToString
-                Dim DealerAddress As String = ds11.Tables("cha").Rows(i).Item(4).ToString
+                Dim DealerAddress As String = ds11.Tables("cha").Rows(i).Item(7).ToString
                 Dim periodText As String = dp1.Text + " - " + dp2.Text
                 period = dp1.Text + " - " + dp2.Text
-                Dim Truck As String = ds11.Tables("cha").Rows(i).Item(5).ToString
-                Dim NoOfHead As String = ds11.Tables("cha").Rows(i).Item(7).ToString
+                Dim Truck As String = ds11.Tables("cha").Rows(i).Item(12).ToString
+                Dim NoOfHead As String = ds11.Tables("cha").Rows(i).Item(13).ToString
 
                 st = "select  Commodity,Qty as Quantity,Rate,Amount from NonMemoItem where MemoNo=?"
                 adp = New OleDbDataAdapter(st, cn)

@@ -93,20 +93,18 @@ Public Class NonSetOpening
                 Catch ex As Exception
                     ' The table is kept from before: its rows stay.
                 End Try
-            Else
-                st = "delete from NonCommo where Commodity=?"
-                cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("?", c)
-                cmd.ExecuteNonQuery()
             End If
             ' NonCommo: Commodity, Rate, opening quantity, opening date, Unit.
-            st = "insert into NonCommo values(?,?,?,?,?)"
+            ' A commodity already there is changed in its own row, so the order stays: the stock
+            ' registers take every commodity's start from the first row.
+            st = If(r = 0, "insert into NonCommo values(?,?,?,?,?)", "update NonCommo set Commodity=?, Rate=?, OpeningQty=?, OpeningDate=?, Unit=? where Commodity=?")
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", c)
             cmd.Parameters.AddWithValue("?", rt)
             cmd.Parameters.AddWithValue("?", q)
             cmd.Parameters.AddWithValue("?", dat)
             cmd.Parameters.AddWithValue("?", unit.Text.Trim)
+            If r <> 0 Then cmd.Parameters.AddWithValue("?", c)
             cmd.ExecuteNonQuery()
 
             st = "select * from [" & c & "] where SDate=?"

@@ -527,7 +527,8 @@ Partial Public Class SaleReg
             Dim totRow As Double = 0
             Dim totCol As Double = 0
 
-            For i = 0 To dg1.RowCount - 1
+            ' The last grid row is the new-row line, which takes no values.
+            For i = 0 To dg1.RowCount - 2
                 totRow = 0
                 totCol = 0
                 For p = 9 To dg1.ColumnCount - 2

@@ -103,19 +103,17 @@ Public Class SetOpening
                 Catch ex As Exception
                     ' The table is kept from before: its rows stay.
                 End Try
-            Else
-                st = "delete from Commo where Commodity=?"
-                cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("?", c)
-                cmd.ExecuteNonQuery()
             End If
             ' Commo: Commodity, Rate, opening quantity, opening date.
-            st = "insert into Commo values(?,?,?,?)"
+            ' A commodity already there is changed in its own row, so the order stays: the stock
+            ' registers take every commodity's start from the first row.
+            st = If(r = 0, "insert into Commo values(?,?,?,?)", "update Commo set Commodity=?, Rate=?, OpeningQty=?, OpeningDate=? where Commodity=?")
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", c)
             cmd.Parameters.AddWithValue("?", rt)
             cmd.Parameters.AddWithValue("?", q)
             cmd.Parameters.AddWithValue("?", dat)
+            If r <> 0 Then cmd.Parameters.AddWithValue("?", c)
             cmd.ExecuteNonQuery()
 
             st = "select * from [" & c & "] where SDate=?"

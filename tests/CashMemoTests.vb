@@ -187,14 +187,16 @@ Public Class CashMemoTests
     End Sub
 
     <Fact>
-    Public Sub UpdateRewritesTheHeader()
+    Public Sub UpdateRewritesTheHeaderAndKeepsAPostedMemoLocked()
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Open(db)
             Save(f)
             f.ctno.Text = "WB-01" : f.rema.Text = "late"
             Ui.Click(f.cUpdate)
-            Assert.Equal("WB-01|late", String.Join("|", db.Query("select Truck,MemoRemark from MemoMaster").Rows(0).ItemArray))
+            Assert.Equal("WB-01|late|lock", String.Join("|", db.Query("select Truck,MemoRemark,MemoStatus from MemoMaster").Rows(0).ItemArray))
             Assert.Contains("Successfully Update Memo", dlg.Text)
+            Ui.Click(f.cStock)
+            Assert.Equal(10.0, Sale(db, "PHH_RICE"))
         End Using
     End Sub
 

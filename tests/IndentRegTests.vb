@@ -333,13 +333,16 @@ Public Class IndentRegTests
             Ui.Click(f.schemePrint)
             Assert.Contains("At First Display Report. Then Print.", dlg.Messages)
             Ui.Click(f.Button14)
+            Lift(f, 3, "WB01", "60")
             Dim g = Panel("D2")
             g.ddat.Value = New Date(2025, 7, 1)
             Ui.Click(g.Button14)
+            Lift(g, 4, "WB02", "30")
             g.dp1.Value = New Date(2025, 5, 1)
             g.dp2.Value = New Date(2025, 5, 31)
+            ' The total is what was lifted against the period's D.O.s (D1: 60 of 100 allotted).
             Ui.Click(g.scheme)
-            Assert.Equal({"1", "100"}, {g.co.Text, g.totqty11.Text})
+            Assert.Equal({"1", "60"}, {g.co.Text, g.totqty11.Text})
             Assert.Equal("D1", db.Scalar("select DOno from DoMasterTemp"))
             For Each btn As Button In New Button() {g.schemePrint, g.schemePrintAmt}
                 Ui.Click(btn)

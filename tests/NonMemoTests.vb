@@ -67,12 +67,16 @@ Public Class NonMemoTests
             SeedMemo(db, 1)
             Dim f As New NonSeparMemo
             f.Show()
+            Ui.Click(f.new_inv)
             f.cNo.Text = "0001"
             Ui.Raise(f.cNo, "KeyPress", New KeyPressEventArgs(Chr(13)))
             Assert.Equal({"05-02-2026", "Feb.2026", "1st", "D1", "B1", "WB01", "R1", "RAM STORES", "MAIN ROAD"},
                          {f.cdat.Text, f.cMon.Text, f.cWee.Text, f.dcod.Text, f.dblo.Text, f.ctno.Text, f.rema.Text, f.dnam.Text, f.dadd.Text})
             Assert.Equal({"OIL", "SOAP"}, Grid(f.dg1).Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString).ToArray)
             Assert.Equal("130.00", f.TOT.Text)
+            ' A row picked from the grid fills the line, with no box.
+            Ui.Raise(f.dg1, "CellClick", New DataGridViewCellEventArgs(0, 1))
+            Assert.Equal({"SOAP", "3", "30.00"}, {f.cnam.Text, f.qty0.Text, f.amt0.Text})
             Assert.Equal("", dlg.Text)
         End Using
     End Sub
@@ -121,7 +125,7 @@ Public Class NonMemoTests
     End Sub
 
     <Fact>
-    Public Sub UpdateRewritesHeaderOnly()
+    Public Sub UpdateRewritesHeaderAndMovesSaleToANewDate()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
             SeedMemo(db, 1)
@@ -129,12 +133,14 @@ Public Class NonMemoTests
             f.Show()
             f.cNo.Text = "0001"
             Ui.Raise(f.cNo, "KeyPress", New KeyPressEventArgs(Chr(13)))
-            f.ctno.Text = "WB09" : f.rema.Text = "R2"
+            f.ctno.Text = "WB09" : f.rema.Text = "R2" : f.cdat.Text = "06-02-2026"
             Ui.Click(f.cUpdate)
             Dim m = db.Query("select Truck, MemoRemark, DealerCode, MemoDate from NonMemoMaster where MemoNo=25260001")
-            Assert.Equal({"WB09", "R2", "D1", "05-02-2026"}, m.Rows(0).ItemArray.Select(Function(x) x.ToString).ToArray)
+            Assert.Equal({"WB09", "R2", "D1", "06-02-2026"}, m.Rows(0).ItemArray.Select(Function(x) x.ToString).ToArray)
             Assert.Equal(2L, db.Scalar("select count(*) from NonMemoItem"))
             Assert.Contains("Memo Updated", dlg.Text)
+            Assert.Equal({3.0, 0.0}, {Sale(db, "OIL"), Sale(db, "SOAP")})
+            Assert.Equal({2.0, 3.0}, {db.Scalar("select Sale from [OIL] where SDate='06-02-2026'"), db.Scalar("select Sale from [SOAP] where SDate='06-02-2026'")})
         End Using
     End Sub
 
@@ -225,6 +231,10 @@ Public Class NonMemoTests
             db.Exec("insert into NonMemoItem values(20210005,'OIL',2,50,100,'Ltr')")
             Dim f As New NonCashMemo
             f.Show()
+            Ui.Click(f.new_inv)
+            f.cNo.Text = ""
+            Ui.Click(f.Button1)
+            Assert.Equal(" Empty Data.", dlg.Text)
             Ui.Click(f.cNo)
             Assert.Equal({"0005"}, f.cNo.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray)
             f.cNo.Text = "0005"
@@ -232,21 +242,30 @@ Public Class NonMemoTests
             Assert.Equal("04-02-2026", f.cdat.Text)
             Assert.Equal("100.00", f.TOT.Text)
             Assert.Equal("OIL", Grid(f.dg1).Rows(0)(0))
+            Ui.Raise(f.dg1, "CellClick", New DataGridViewCellEventArgs(0, 0))
+            Assert.Equal({"OIL", "2", "100.00"}, {f.cnam.Text, f.qty0.Text, f.amt0.Text})
+            Assert.Equal(" Empty Data.", dlg.Text)
         End Using
     End Sub
 
     <Fact>
-    Public Sub NonCashMemoDeleteRemovesMemoAndItsSale()
+    Public Sub NonCashMemoDeleteTakesOffTheSaleOfAPostedMemoOnly()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
-            db.Exec("insert into NonMemoMaster values(20210005,'05-02-2026','','','','','','','','','unlock','','','')")
-            db.Exec("insert into NonMemoItem values(20210005,'OIL',2,50,100,'Ltr')")
+            For Each m In {"5|unlock", "6|lock"}
+                db.Exec("insert into NonMemoMaster values(?,'05-02-2026','','','','','','','','',?,'','','')", 20210000 + CInt(m.Split("|"c)(0)), m.Split("|"c)(1))
+                db.Exec("insert into NonMemoItem values(?,'OIL',2,50,100,'Ltr')", 20210000 + CInt(m.Split("|"c)(0)))
+            Next
             Dim f As New NonCashMemo
             f.Show()
             f.cNo.Text = "0005"
             Ui.Click(f.cDELETE)
+            Assert.Equal(1L, db.Scalar("select count(*) from NonMemoMaster"))
+            Assert.Equal(1L, db.Scalar("select count(*) from NonMemoItem"))
+            Assert.Equal(5.0, Sale(db, "OIL"))
+            f.cNo.Text = "0006"
+            Ui.Click(f.cDELETE)
             Assert.Equal(0L, db.Scalar("select count(*) from NonMemoMaster"))
-            Assert.Equal(0L, db.Scalar("select count(*) from NonMemoItem"))
             Assert.Equal(3.0, Sale(db, "OIL"))
         End Using
     End Sub

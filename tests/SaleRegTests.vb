@@ -311,6 +311,7 @@ Public Class SaleRegTests
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Seed(db)
             Ui.Click(f.Button6)
+            Assert.DoesNotContain("Exception", dlg.Text)
             Dim t = Grid(f.dg1)
             Assert.Equal({"AAY_RICE", "AAY_SUGAR", "PHH_WHEAT", "SPHH_SUGAR", "TotalQty"}, Columns(t).Skip(9).ToArray)
             Assert.Equal({"15", "5", "7", "5"}, Col(t, "TotalQty").Take(4).ToArray)
@@ -403,6 +404,9 @@ Public Class SaleRegTests
             Dim f = SeedNon(db)
             Ui.Click(f.summa)
             Dim t = db.Query("select * from NonSaleRegSumm order by DealerAddress")
+            Assert.Equal({"Amal", "Bimal"}, Col(t, "DealerName"))
+            Dim d = db.Query("select DealerCode, IndentNoDate, TrackNo, DealerName, DealerAddress from NonSaleReg order by MemoNo")
+            Assert.Equal({"D1", "IND 1", "WB-1", "Amal", "Addr1"}, d.Rows(0).ItemArray.Select(Function(x) x.ToString).ToArray)
             Assert.Equal({"2.00000", "1.00000"}, Col(t, "tQty1"))
             Assert.Equal({"100.00", "50.00"}, Col(t, "tAmount1"))
             Assert.Equal({"30.00", "0.00"}, Col(t, "tAmount2"))

@@ -85,6 +85,25 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub DealerMenuDisposesItsDialogOnceClosed()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim shown As DealerMR = Nothing
+            Dim t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   shown = Application.OpenForms.OfType(Of DealerMR)().FirstOrDefault()
+                                   If shown Is Nothing Then Exit Sub
+                                   t.Stop()
+                                   Ui.Click(shown.bsave)
+                                   shown.Close()
+                               End Sub
+            t.Start()
+            Ui.Raise(New MainMenu().COMPANYToolStripMenuItem, "Click")
+            Assert.Contains("Empty Data.", dlg.Text)
+            Assert.True(shown.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SetOpeningCreatesTheCommodityItsTableAndColumns()
         Using db As New TestDb
             NewCommodity("NEW_RICE", "3.5", "120", #4/1/2025#)
@@ -207,6 +226,26 @@ Public Class StartTests
             Assert.Equal({"01-04-2025", "02-04-2025", "03-04-2025", "04-04-2025", "05-04-2025"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray)
             Assert.Equal({100.0, 100, 100, 89, 89}, t.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Opening"))).ToArray)
             Assert.Equal({100.0, 100, 89, 89, 89}, t.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Closing"))).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AChangedOpeningKeepsTheRegistersStartDate()
+        Using db As New TestDb
+            NewCommodity("RICE", "2", "100", #4/1/2025#)
+            NewCommodity("DAL", "2", "10", #4/3/2025#)
+            NewCommodity("RICE", "3", "100", #4/1/2025#)
+            NewNonCommodity("SOAP", "Pcs", "40", Date.Today.AddDays(-2))
+            NewNonCommodity("OIL", "Ltr", "5", Date.Today.AddDays(-1))
+            NewNonCommodity("SOAP", "Pcs", "40", Date.Today.AddDays(-2))
+            Using dlg As New Dialogs("05-04-2025", "")
+                Ui.Raise(New MainMenu().CreateStockRegisterToolStripMenuItem1, "Click")
+                Assert.Contains("Current Opening Balance Date =01-04-2025", dlg.Text)
+                Ui.Raise(New MainMenu().CreateStockRegisterToolStripMenuItem, "Click")
+            End Using
+            Assert.Equal(3.0, CDbl(db.Scalar("select Rate from Commo where Commodity='RICE'")))
+            Assert.Equal(100.0, CDbl(db.Scalar("select Closing from RICETemp where SDate='05-04-2025'")))
+            Assert.Equal({40.0, 40, 40}, db.Query("select Closing from SOAPTemp").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray)
         End Using
     End Sub
 
