@@ -85,15 +85,6 @@ Public Class NonSetOpening
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             cn.Open()
-            If r = 0 Then
-                Try
-                    st = "CREATE TABLE [" & c & "](SDate Text, Opening Number, Received Number, Sale Number, Shortage Number, Closing Number, InTransfer Number, FromCommo Text, OutTransfer Number, ToCommo Text)"
-                    cmd = New OleDbCommand(st, cn)
-                    cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                    ' The table is kept from before: its rows stay.
-                End Try
-            End If
             ' NonCommo: Commodity, Rate, opening quantity, opening date, Unit.
             ' A commodity already there is changed in its own row, so the order stays: the stock
             ' registers take every commodity's start from the first row.
@@ -106,23 +97,7 @@ Public Class NonSetOpening
             cmd.Parameters.AddWithValue("?", unit.Text.Trim)
             If r <> 0 Then cmd.Parameters.AddWithValue("?", c)
             cmd.ExecuteNonQuery()
-
-            st = "select * from [" & c & "] where SDate=?"
-            adp = New OleDbDataAdapter(st, cn)
-            adp.SelectCommand.Parameters.AddWithValue("?", dat)
-            ds1 = New DataSet
-            If adp.Fill(ds1, "cha") = 0 Then
-                st = "insert into [" & c & "] values(?,?,0,0,0,0,0,'',0,'')"
-                cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("?", dat)
-                cmd.Parameters.AddWithValue("?", q)
-            Else
-                st = "update [" & c & "] set Opening=? where SDate=?"
-                cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("?", q)
-                cmd.Parameters.AddWithValue("?", dat)
-            End If
-            cmd.ExecuteNonQuery()
+            SetOpening.openingRow(c, dat, q, r = 0)
 
             st = "select Commodity from NonCommo"
             adp = New OleDbDataAdapter(st, cn)

@@ -95,15 +95,6 @@ Public Class SetOpening
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             cn.Open()
-            If r = 0 Then
-                Try
-                    st = "CREATE TABLE [" & c & "](SDate Text, Opening Number, Received Number, Sale Number, Shortage Number, Closing Number, InTransfer Number, FromCommo Text, OutTransfer Number, ToCommo Text)"
-                    cmd = New OleDbCommand(st, cn)
-                    cmd.ExecuteNonQuery()
-                Catch ex As Exception
-                    ' The table is kept from before: its rows stay.
-                End Try
-            End If
             ' Commo: Commodity, Rate, opening quantity, opening date.
             ' A commodity already there is changed in its own row, so the order stays: the stock
             ' registers take every commodity's start from the first row.
@@ -115,23 +106,7 @@ Public Class SetOpening
             cmd.Parameters.AddWithValue("?", dat)
             If r <> 0 Then cmd.Parameters.AddWithValue("?", c)
             cmd.ExecuteNonQuery()
-
-            st = "select * from [" & c & "] where SDate=?"
-            adp = New OleDbDataAdapter(st, cn)
-            adp.SelectCommand.Parameters.AddWithValue("?", dat)
-            ds1 = New DataSet
-            If adp.Fill(ds1, "cha") = 0 Then
-                st = "insert into [" & c & "] values(?,?,0,0,0,0,0,'',0,'')"
-                cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("?", dat)
-                cmd.Parameters.AddWithValue("?", q)
-            Else
-                st = "update [" & c & "] set Opening=? where SDate=?"
-                cmd = New OleDbCommand(st, cn)
-                cmd.Parameters.AddWithValue("?", q)
-                cmd.Parameters.AddWithValue("?", dat)
-            End If
-            cmd.ExecuteNonQuery()
+            openingRow(c, dat, q, r = 0)
 
             st = "select Commodity from Commo"
             adp = New OleDbDataAdapter(st, cn)
@@ -168,6 +143,37 @@ Public Class SetOpening
         End Try
         SetOpening_Load(sender, e)
         shows_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Creates a new commodity's own daily table (one kept from before keeps its rows) and writes
+    ''' q as the Opening of day dat. NonSetOpening uses it too. cn must be open.
+    ''' </summary>
+    Friend Shared Sub openingRow(ByVal c As String, ByVal dat As String, ByVal q As Double, ByVal isNew As Boolean)
+        If isNew Then
+            Try
+                st = "CREATE TABLE [" & c & "](SDate Text, Opening Number, Received Number, Sale Number, Shortage Number, Closing Number, InTransfer Number, FromCommo Text, OutTransfer Number, ToCommo Text)"
+                cmd = New OleDbCommand(st, cn)
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+            End Try
+        End If
+        st = "select * from [" & c & "] where SDate=?"
+        adp = New OleDbDataAdapter(st, cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", dat)
+        Dim d As New DataSet
+        If adp.Fill(d, "cha") = 0 Then
+            st = "insert into [" & c & "] values(?,?,0,0,0,0,0,'',0,'')"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", dat)
+            cmd.Parameters.AddWithValue("?", q)
+        Else
+            st = "update [" & c & "] set Opening=? where SDate=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", q)
+            cmd.Parameters.AddWithValue("?", dat)
+        End If
+        cmd.ExecuteNonQuery()
     End Sub
 
     ''' <summary>
