@@ -249,6 +249,24 @@ Public Class NonMemoTests
     End Sub
 
     <Fact>
+    Public Sub NonCashMemoListAddsAndDeletesAnItem()
+        Using db As New TestDb, dlg As New Dialogs
+            Seed(db)
+            db.Exec("insert into NonMemoMaster values(20210005,'05-02-2026','','','','','','','','','unlock','','','')")
+            Dim f As New NonCashMemo
+            f.Show()
+            f.cNo.Text = "0005" : Ui.Click(f.Button1)
+            f.qty0.Text = "4" : f.cnam.SelectedItem = "SOAP"
+            Assert.Equal("40.00", f.amt0.Text)
+            Ui.Click(f.caddList2)
+            Assert.Equal("40.00", f.TOT.Text)
+            Ui.Raise(f.dg1, "CellClick", New DataGridViewCellEventArgs(0, 0))
+            Ui.Click(f.deleList2)
+            Assert.Equal(0L, db.Scalar("select count(*) from NonMemoItem"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NonCashMemoDeleteTakesOffTheSaleOfAPostedMemoOnly()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
