@@ -249,20 +249,30 @@ Public Class NonMemoTests
     End Sub
 
     <Fact>
-    Public Sub NonCashMemoListAddsAndDeletesAnItem()
+    Public Sub NonCashMemoListChangesSaleOfAPostedMemoOnly()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
-            db.Exec("insert into NonMemoMaster values(20210005,'05-02-2026','','','','','','','','','unlock','','','')")
+            For Each m In {"5|unlock", "6|lock"}
+                db.Exec("insert into NonMemoMaster values(?,'05-02-2026','','','','','','','','',?,'','','')", 20210000 + CInt(m.Split("|"c)(0)), m.Split("|"c)(1))
+                db.Exec("insert into NonMemoItem values(?,'OIL',2,50,100,'Ltr')", 20210000 + CInt(m.Split("|"c)(0)))
+            Next
             Dim f As New NonCashMemo
             f.Show()
             f.cNo.Text = "0005" : Ui.Click(f.Button1)
             f.qty0.Text = "4" : f.cnam.SelectedItem = "SOAP"
             Assert.Equal("40.00", f.amt0.Text)
             Ui.Click(f.caddList2)
-            Assert.Equal("40.00", f.TOT.Text)
+            Assert.Equal("140.00", f.TOT.Text)
             Ui.Raise(f.dg1, "CellClick", New DataGridViewCellEventArgs(0, 0))
             Ui.Click(f.deleList2)
-            Assert.Equal(0L, db.Scalar("select count(*) from NonMemoItem"))
+            Assert.Equal(1L, db.Scalar("select count(*) from NonMemoItem where MemoNo=20210005"))
+            Assert.Equal({5.0, 3.0}, {Sale(db, "OIL"), Sale(db, "SOAP")})
+            f.cNo.Text = "0006" : Ui.Click(f.Button1)
+            f.qty0.Text = "4" : f.cnam.SelectedItem = "SOAP"
+            Ui.Click(f.caddList2)
+            Ui.Raise(f.dg1, "CellClick", New DataGridViewCellEventArgs(0, 0))
+            Ui.Click(f.deleList2)
+            Assert.Equal({3.0, 7.0}, {Sale(db, "OIL"), Sale(db, "SOAP")})
         End Using
     End Sub
 
