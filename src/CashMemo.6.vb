@@ -122,20 +122,7 @@ Partial Public Class CashMemo
                 ' As in crevert, an item that fails (no table for its commodity) is reported and
                 ' the others are still posted, so the memo is locked once and reverted alike.
                 Try
-                    Dim ck1 As Double = Val(dsDepo.Tables("cha").Rows(i).Item(2).ToString)
-                    adp = New OleDbDataAdapter("select  * from " & QuoteTableName(ck) & " where SDate=?", cn)
-                    adp.SelectCommand.Parameters.AddWithValue("SDate", ccd)
-                    Dim ds1 As New DataSet
-                    If adp.Fill(ds1, "cha") = 0 Then
-                        cmd = New OleDbCommand("insert into " & QuoteTableName(ck) & " values(?,0,0,?,0,0,0,'',0,'')", cn)
-                        cmd.Parameters.AddWithValue("SDate", ccd)
-                        cmd.Parameters.AddWithValue("Sale", ck1)
-                    Else
-                        cmd = New OleDbCommand("update " & QuoteTableName(ck) & " set Sale=? where SDate=?", cn)
-                        cmd.Parameters.AddWithValue("Sale", Val(ds1.Tables("cha").Rows(0).Item(3).ToString) + ck1)
-                        cmd.Parameters.AddWithValue("SDate", ccd)
-                    End If
-                    cmd.ExecuteNonQuery()
+                    NonSeparMemo.addSale(ck, ccd, Val(dsDepo.Tables("cha").Rows(i).Item(2).ToString))
                 Catch ex As Exception
                     MsgBox("Wrong Commodity=" & ck & Environment.NewLine & ex.Message)
                 End Try
