@@ -249,6 +249,23 @@ Public Class NonMemoTests
     End Sub
 
     <Fact>
+    Public Sub NonCashMemoShowAllMemoListsEveryMemo()
+        Using db As New TestDb, dlg As New Dialogs
+            Seed(db)
+            For Each n In {20210006, 20210005}
+                db.Exec("insert into NonMemoMaster values(?,'05-02-2026','','','','','','','','','unlock','','','')", n)
+            Next
+            db.Exec("insert into NonMemoItem values(20210005,'OIL',2,50,100,'Ltr')")
+            Dim f As New NonCashMemo
+            f.Show()
+            f.cNo.Text = "0005" : Ui.Click(f.Button1)
+            Ui.Click(f.Button2)
+            Assert.Equal({20210005.0, 20210006.0}, Grid(f.dg1).Rows.Cast(Of DataRow).Select(Function(x) CDbl(x("MemoNo"))).ToArray)
+            Assert.Equal("2", f.co.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NonCashMemoListChangesSaleOfAPostedMemoOnly()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
