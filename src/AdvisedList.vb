@@ -227,7 +227,8 @@ Public Class AdvisedList
                 wSheet.Cells(iRow + 2, iColumn + 1) = dg1.Item(iColumn, iRow).Value.ToString
             Next
         Next
-        wSheet.SaveAs("report.xls", missValue, missValue, missValue, missValue, missValue, missValue, missValue, missValue, missValue)
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        wSheet.SaveAs(reportPath, missValue, missValue, missValue, missValue, missValue, missValue, missValue, missValue, missValue)
         wBook.Close(missValue, missValue, missValue)
         ' Excel is told to quit before the interop objects are released.
         excel.Quit()
@@ -238,7 +239,7 @@ Public Class AdvisedList
 
         MsgBox("You can find the file report.xls")
         ' Opens the saved file in a new Excel process.
-        Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
     End Sub
 
@@ -807,7 +808,7 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
                 tA = 0
                 tV = 0
 
-                For p = 5 To dg1.ColumnCount - 2
+                For p = 5 To dg1.Columns("TotalQty").Index - 1
                     Try
                         If Not dg1.Rows(i).Cells(p).Value.ToString = "" Then
                             tA = tA + Val(dg1.Rows(i).Cells(p).Value.ToString)
@@ -823,7 +824,7 @@ MessageBoxDefaultButton.Button1) = DialogResult.No Then Exit Sub
 
             Next
         Catch ex As Exception
-
+            MsgBox(" Selection Error" & ex.ToString)
         End Try
     End Sub
 
