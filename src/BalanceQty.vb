@@ -477,9 +477,13 @@ Public Class BalanceQty
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Add(misValue)
-        Dim xlWorkSheet1 As Microsoft.Office.Interop.Excel.Worksheet = xlWorkBook.Sheets("sheet1")
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlWorkSheet1 As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
         Dim i, j As Integer
+        Try
+            xlWorkBook = xlApp.Workbooks.Add(misValue)
+            xlWorkSheet1 = xlWorkBook.Sheets("sheet1")
         For i = 0 To dg1.ColumnCount - 1
             xlWorkSheet1.Cells(1, i + 1) = dg1.Columns(i).HeaderText
 
@@ -502,16 +506,18 @@ Public Class BalanceQty
         Next
 
 
-        xlWorkSheet1.Cells.EntireColumn.AutoFit()
-        xlWorkSheet1.SaveAs("report.xls")
-        xlWorkBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet1)
+            xlWorkSheet1.Cells.EntireColumn.AutoFit()
+            xlWorkSheet1.SaveAs(reportPath)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet1)
+        End Try
 
         MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -686,9 +692,17 @@ Public Class BalanceQty
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
-                ' Ends by showing Balance in the grid and opening the print form through the
-                ' LedgerSumm handler.
-                Call LedgerSumm_Click(sender, e)
+                ' Ends by showing RetuMasterPrint in the grid and opening the print form over it.
+                st = "select * from RetuMasterPrint"
+                adp = New OleDb.OleDbDataAdapter(st, cn)
+                dsDepo = New DataSet
+                r = adp.Fill(dsDepo, "cha")
+                co.Text = r
+                dg1.DataSource = dsDepo
+                dg1.DataMember = "cha"
+                stPrint = "select * from RetuMasterPrint"
+                Dim cform As New SaleReg_PRINT
+                cform.Show()
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -708,7 +722,7 @@ Public Class BalanceQty
 
     ''' <summary>
     ''' Shows the Balance table in the grid and opens the print form over it through stPrint.
-    ''' showBal and Button6 call it directly.
+    ''' Button6 calls it directly.
     ''' </summary>
     Private Sub LedgerSumm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerSumm.Click
         Try
@@ -1058,10 +1072,9 @@ Public Class BalanceQty
                     Balance = balAyyRi + balAyyAta + balAyyWh + balPhhRi + balPhhAta + balPhhWh + bal_Ksy_I_Rice + bal_Ksy_I_Wheat + bal_Ksy_II_Rice + bal_Ksy_II_Wheat + balAyysuj + bal7rstWh + bal7rstRi
 
                     Try
-                        ' The row is skipped when the summed balance is zero. That also happens
-                        ' when per-commodity balances cancel out, e.g. 5 rice left and 5 wheat
-                        ' over-sold.
-                        If Not (Balance = 0) Then
+                        ' The row is skipped only when every per-commodity balance is zero, so
+                        ' balances that cancel out in the sum are still written.
+                        If Not (balAyyRi = 0 And balAyyAta = 0 And balAyyWh = 0 And balPhhRi = 0 And balPhhAta = 0 And balPhhWh = 0 And bal_Ksy_I_Rice = 0 And bal_Ksy_I_Wheat = 0 And bal_Ksy_II_Rice = 0 And bal_Ksy_II_Wheat = 0 And balAyysuj = 0 And bal7rstWh = 0 And bal7rstRi = 0) Then
                             st = "INSERT INTO Balance VALUES('Balance',?,?,?,?,?," & _
                          balAyyAta & "," & balAyyRi & "," & balAyyWh & "," & balPhhAta & "," & balPhhRi & "," & balPhhWh & "," & bal_Ksy_I_Rice & "," & _
                          bal_Ksy_I_Wheat & "," & bal_Ksy_II_Rice & "," & bal_Ksy_II_Wheat & "," & balAyysuj & "," & bal7rstWh & "," & bal7rstRi & "," & Balance & ",'','')"
