@@ -136,8 +136,9 @@ Partial Public Class CashMemo
                 adp.Fill(ds1, "com")
                 Dim rate As String
 
-                ' Rows(0) throws when the line's commodity is not in Commo. The catch then skips
-                ' the rates of all later lines.
+                ' A line whose commodity is not in Commo is skipped, and later lines still get
+                ' their rates.
+                If ds1.Tables("com").Rows.Count = 0 Then Continue For
                 rate = Format(Val(ds1.Tables("com").Rows(0).Item(1).ToString), "0.00")
 
                 TableLayoutPanel1.Controls("rat" & p).Text = rate
