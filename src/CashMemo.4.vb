@@ -36,14 +36,16 @@ Partial Public Class CashMemo
         Else
             Dim datt As String = Format(DateTime.Now.Day(), "00") & "-" & Format(DateTime.Now.Month(), "00") & "-" & Format(DateTime.Now.Year(), "0000")
             Dim current As String = Now.Hour.ToString("00") & ":" & Now.Minute.ToString("00") & ":" & Now.Second.ToString("00")
+            Dim tr As OleDbTransaction = Nothing
             Try
                 If cn.State = ConnectionState.Closed Then cn.Open()
+                tr = cn.BeginTransaction()
                 ' The memo key is busi * 10000 + cNo, e.g. busi 12 and cNo 345 give 120345.
                 ' cNo must stay below 10000 or keys of different busi values collide. The same
                 ' expression is rebuilt for every insert and for showItem, so all of them must
                 ' stay identical.
                 st = "INSERT INTO MemoMaster VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?,?,?,?,?,'unlock',?,?,?)"
-                cmd = New OleDbCommand(st, cn)
+                cmd = New OleDbCommand(st, cn, tr)
                 ' OLE DB binds ? placeholders by position, so these calls must follow the
                 ' column order, with the fixed 'unlock' value sitting between the ninth and
                 ' tenth placeholders.
@@ -65,7 +67,7 @@ Partial Public Class CashMemo
                 ' of the twelve blocks pairs fields with the same number suffix.
                 If Val(q1) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com1.Text)
                     cmd.Parameters.AddWithValue("?", Format(q1, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat1.Text)
@@ -75,7 +77,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q2) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com2.Text)
                     cmd.Parameters.AddWithValue("?", Format(q2, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat2.Text)
@@ -85,7 +87,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q3) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com3.Text)
                     cmd.Parameters.AddWithValue("?", Format(q3, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat3.Text)
@@ -95,7 +97,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q4) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com4.Text)
                     cmd.Parameters.AddWithValue("?", Format(q4, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat4.Text)
@@ -105,7 +107,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q5) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com5.Text)
                     cmd.Parameters.AddWithValue("?", Format(q5, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat5.Text)
@@ -115,7 +117,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q6) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com6.Text)
                     cmd.Parameters.AddWithValue("?", Format(q6, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat6.Text)
@@ -125,7 +127,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q7) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com7.Text)
                     cmd.Parameters.AddWithValue("?", Format(q7, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat7.Text)
@@ -135,7 +137,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q8) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com8.Text)
                     cmd.Parameters.AddWithValue("?", Format(q8, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat8.Text)
@@ -145,7 +147,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q9) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com9.Text)
                     cmd.Parameters.AddWithValue("?", Format(q9, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat9.Text)
@@ -155,7 +157,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q10) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com10.Text)
                     cmd.Parameters.AddWithValue("?", Format(q10, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat10.Text)
@@ -165,7 +167,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q11) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com11.Text)
                     cmd.Parameters.AddWithValue("?", Format(q11, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat11.Text)
@@ -175,7 +177,7 @@ Partial Public Class CashMemo
                 End If
                 If Val(q12) <> 0 Then
                     st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?,?)"
-                    cmd = New OleDbCommand(st, cn)
+                    cmd = New OleDbCommand(st, cn, tr)
                     cmd.Parameters.AddWithValue("?", com12.Text)
                     cmd.Parameters.AddWithValue("?", Format(q12, "0.00000"))
                     cmd.Parameters.AddWithValue("?", rat12.Text)
@@ -187,6 +189,7 @@ Partial Public Class CashMemo
                 ' memo key.
                 st = "select  * from MemoItemTem"
                 adp = New OleDbDataAdapter(st, cn)
+                adp.SelectCommand.Transaction = tr
                 dsDepo = New DataSet
                 r = adp.Fill(dsDepo, "cha")
                 Dim d1, d2, d3, d4 As String, d6 As Double = 0
@@ -219,7 +222,7 @@ Partial Public Class CashMemo
 
                         st = "INSERT INTO MemoItem VALUES(" & CType(CType(busi.Text, Double) * 10000 + cNo.Text, String) & ",?,?,?,?," & b5 & ")"
 
-                        cmd = New OleDbCommand(st, cn)
+                        cmd = New OleDbCommand(st, cn, tr)
                         cmd.Parameters.AddWithValue("?", d1)
                         cmd.Parameters.AddWithValue("?", d2)
                         cmd.Parameters.AddWithValue("?", d3)
@@ -227,20 +230,30 @@ Partial Public Class CashMemo
                         cmd.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox(cnam.Text & ex.ToString)
+                        Throw
                     End Try
 fff:
                 Next
-                ' Clears every temporary row, including any whose insert failed above.
+                ' Clears every temporary row once all of them are written or skipped.
                 st = "delete from MemoItemTem"
-                cmd = New OleDbCommand(st, cn)
+                cmd = New OleDbCommand(st, cn, tr)
                 cmd.ExecuteNonQuery()
+                tr.Commit()
+                tr = Nothing
                 ' Refreshes the grid and stock while the connection is still open; Finally
                 ' closes it afterwards.
                 showItem(CType(CType(busi.Text, Double) * 10000 + cNo.Text, String))
                 cStock_Click(sender, e)
             Catch ex As Exception
                 ' Any failure in the block lands here, not only a duplicate key. Rows written
-                ' before the failure are kept.
+                ' before the commit are rolled back.
+                If tr IsNot Nothing Then
+                    Try
+                        tr.Rollback()
+                    Catch ex2 As Exception
+
+                    End Try
+                End If
                 MsgBox("Already Exist Memo. Check Properly." & Environment.NewLine & ex.ToString)
             Finally
                 cn.Close()

@@ -18,6 +18,7 @@ Namespace Global.System.Data.OleDb
         Private ReadOnly excel As Boolean
         Private opened As Boolean
         Friend Db As SqliteConnection
+        Friend Pending As OleDbTransaction
         Private Shared registered As Boolean
 
         Public Sub New(ByVal connectionString As String)
@@ -68,7 +69,16 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             If Db IsNot Nothing Then Db.Close() : Db = Nothing
             opened = False
+            Pending = Nothing
         End Sub
+
+        ''' <summary>One local transaction at a time, as Jet has; closing the connection rolls it back.</summary>
+        Public Function BeginTransaction() As OleDbTransaction
+            If Not opened Then Throw New InvalidOperationException("BeginTransaction requires an open and available Connection. The connection's current state is closed.")
+            If Pending IsNot Nothing Then Throw New InvalidOperationException("OleDbConnection does not support parallel transactions.")
+            Pending = New OleDbTransaction With {.Connection = Me, .Db = Db.BeginTransaction()}
+            Return Pending
+        End Function
 
         ''' <summary>Reads the tab-separated sheet file as a table of text cells (blank cells are DBNull).</summary>
         Friend Function ReadSheet() As DataTable
@@ -100,6 +110,19 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    Public Class OleDbTransaction
+        Friend Connection As OleDbConnection
+        Friend Db As SqliteTransaction
+
+        Public Sub Commit()
+            Db.Commit() : Connection.Pending = Nothing
+        End Sub
+
+        Public Sub Rollback()
+            Db.Rollback() : Connection.Pending = Nothing
+        End Sub
+    End Class
+
     Public Class OleDbParameter
         Public ParameterName As String
         Public Value As Object
@@ -119,6 +142,7 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbCommand
         Friend CommandText As String
         Friend Connection As OleDbConnection
+        Public Transaction As OleDbTransaction
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         Public Sub New()
@@ -127,6 +151,11 @@ Namespace Global.System.Data.OleDb
         Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection)
             CommandText = cmdText
             Me.Connection = connection
+        End Sub
+
+        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
+            Me.Transaction = transaction
         End Sub
 
         Public Function ExecuteNonQuery() As Integer
@@ -139,6 +168,9 @@ Namespace Global.System.Data.OleDb
         Friend Function ToSqlite(ByVal caller As String) As SqliteCommand
             If Connection Is Nothing OrElse Connection.State <> ConnectionState.Open Then
                 Throw New InvalidOperationException(caller & " requires an open and available Connection. The connection's current state is closed.")
+            End If
+            If Transaction IsNot Connection.Pending Then
+                Throw New InvalidOperationException(caller & " requires the command to have a transaction when the connection assigned to the command is in a pending local transaction.")
             End If
             Dim marks As Integer
             Dim sql As String = AccessSql.Translate(CommandText, marks)

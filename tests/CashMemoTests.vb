@@ -143,6 +143,21 @@ Public Class CashMemoTests
     End Sub
 
     <Fact>
+    Public Sub SaveThatFailsOnAnItemWritesNothingAndKeepsTheExtraLine()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = Open(db)
+            db.Exec("CREATE TRIGGER noSpl BEFORE INSERT ON MemoItem WHEN NEW.Commodity='SPL_RICE' BEGIN SELECT RAISE(ABORT,'write failed'); END")
+            f.cnam.Text = "SPL_RICE" : Ui.Raise(f.cnam, "SelectedIndexChanged")
+            f.qty20.Text = "3" : Ui.Click(f.amt0)
+            Ui.Click(f.caddList)
+            Save(f)
+            Assert.Equal(0L, db.Scalar("select count(*) from MemoMaster"))
+            Assert.Equal("", Items(db, 25260001))
+            Assert.Equal(1L, db.Scalar("select count(*) from MemoItemTem"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StockPostingAndRevert()
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Open(db)
