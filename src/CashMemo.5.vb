@@ -222,6 +222,7 @@ Partial Public Class CashMemo
         If MessageBox.Show(" Confirm Update Cash Memo?   ", "Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
+        Dim tr As OleDbTransaction = Nothing
         Try
 
             If cNo.Text = "" Or dcod.Text = "" Or dblo.Text = "" Or cMon.Text = "" Or cWee.Text = "" Then
@@ -253,8 +254,9 @@ Partial Public Class CashMemo
 
             ' An update is done as a delete followed by a full insert of the header row, so every
             ' column must be supplied again.
+            tr = cn.BeginTransaction()
             st = "delete from MemoMaster where MemoNo=" & (busi.Text * 10000 + cNo.Text)
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tr)
             Dim p1 As Integer = cmd.ExecuteNonQuery
 
             ' This statement has 13 ? markers, bound by position to the 13 AddWithValue calls
@@ -265,7 +267,7 @@ Partial Public Class CashMemo
                  "?,?,?,?,?," & _
                  "?)"
 
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tr)
             cmd.Parameters.AddWithValue("?", cdat.Text)
             cmd.Parameters.AddWithValue("?", cMon.Text)
             cmd.Parameters.AddWithValue("?", cWee.Text)
@@ -280,11 +282,15 @@ Partial Public Class CashMemo
             cmd.Parameters.AddWithValue("?", dnam.Text)
             cmd.Parameters.AddWithValue("?", dadd.Text)
             Dim p As Integer = cmd.ExecuteNonQuery
+            tr.Commit()
 
             showItem(busi.Text * 10000 + cNo.Text)
             MsgBox(" Successfully Update Memo.")
 
         Catch ex As Exception
+            If tr IsNot Nothing AndAlso tr.Connection IsNot Nothing Then
+                tr.Rollback()
+            End If
             MsgBox("Duplicate Memo or Empty Data or Improper Data Enter. Check Properly.")
         Finally
             cn.Close()
