@@ -37,6 +37,7 @@ Partial Public Class CashMemo
             adp = New OleDbDataAdapter(st, cn)
             dsDepo = New DataSet
             r = adp.Fill(dsDepo, "cha")   ' Cash Memo Table
+            Dim tr As OleDbTransaction = cn.BeginTransaction()
             Dim ck As String
             Dim ck1 As Double = 0
             ' The loop bound is read once, so reassigning r inside the loop does not change how
@@ -53,10 +54,13 @@ Partial Public Class CashMemo
                     ' OleDb binds parameters by position, not by name, so they must be added in
                     ' the order of the ? marks.
                     adp.SelectCommand.Parameters.AddWithValue("SDate", ccd)
+                    adp.SelectCommand.Transaction = tr
                     Dim ds1 As New DataSet
                     r = adp.Fill(ds1, "cha")   ' Accept Table
                     If r = 0 Then   ' Invalid Accept Table
                         MsgBox("Wrong Commodity=" & ck)
+                        tr.Rollback()
+                        Exit Sub
                     Else
                         ' The posted quantity is taken back out of Sale. For example, Sale 50 and
                         ' qty 12 leave 38. Val turns a blank or non-numeric Sale into 0.
@@ -68,15 +72,20 @@ Partial Public Class CashMemo
                         ' WHERE clause.
                         cmd.Parameters.AddWithValue("Sale", upz)
                         cmd.Parameters.AddWithValue("SDate", ccd)
+                        cmd.Transaction = tr
                         cmd.ExecuteNonQuery()     ' Accept Table
                     End If
                 Catch ex As Exception
                     MsgBox(cnam.Text + ex.ToString)
+                    tr.Rollback()
+                    Exit Sub
                 End Try       ' MemoItem Table
             Next   ' MemoItem Table
             st = "update MemoMaster set MemoStatus='unlock' where MemoNo=" & busi.Text * 10000 + cNo.Text
             cmd = New OleDbCommand(st, cn)
+            cmd.Transaction = tr
             cmd.ExecuteNonQuery()   ' Cash Memo Table
+            tr.Commit()
             MsgBox(" Successfully updated Stack Register.")
             ' Re-running the selection handler refreshes the form for the same memo.
             cNo_SelectedIndexChanged(sender, e)

@@ -181,6 +181,19 @@ Public Class CashMemoTests
     End Sub
 
     <Fact>
+    Public Sub RevertThatMeetsAMissingStockRowLeavesTheMemoPosted()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = Open(db)
+            Save(f)
+            db.Exec("delete from PHH_ATTA where SDate='10-02-2026'")
+            Ui.Click(f.crevert)
+            Assert.Contains("Wrong Commodity=PHH_ATTA", dlg.Text)
+            Assert.Equal(10.0, Sale(db, "PHH_RICE"))
+            Assert.Equal("lock", db.Scalar("select MemoStatus from MemoMaster"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SelectingASavedMemoLoadsItAndItsItemsCanBeAddedAndDeleted()
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Open(db)
