@@ -146,8 +146,8 @@ Partial Public Class CashMemo
                 If (p <> 0) Then
                     Me.TableLayoutPanel1.Controls("TableLayoutPanel" + (p + 1).ToString()).Controls("qty2" + p.ToString()).Text() = Qty1
                 Else
-                    ' A failed insert for one commodity is ignored, so the remaining commodities
-                    ' still load.
+                    ' A failed insert for one commodity is reported and skipped, so the remaining
+                    ' commodities still load.
                     Try
                         STax = Qty1
                         A = CommiNo
@@ -169,6 +169,7 @@ Partial Public Class CashMemo
                         cmd.ExecuteNonQuery()
                         showTem()
                     Catch ae As Exception
+                        MsgBox(" Commodity " + CommiNo + " Not Loaded." + ae.ToString())
                     Finally
                     End Try
                 End If
