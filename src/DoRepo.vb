@@ -87,12 +87,15 @@ Public Class DoRepo
     End Sub
 
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
+        Dim appXL As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim wbXl As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim shXl As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Try
             Dim c, d As Integer
             Dim no As Object = System.Reflection.Missing.Value
-            Dim appXL As New Microsoft.Office.Interop.Excel.Application
-            Dim wbXl As Microsoft.Office.Interop.Excel.Workbook = appXL.Workbooks.Add(no)
-            Dim shXl As Microsoft.Office.Interop.Excel.Worksheet = wbXl.Sheets("sheet1")
+            appXL = New Microsoft.Office.Interop.Excel.Application
+            wbXl = appXL.Workbooks.Add(no)
+            shXl = wbXl.Sheets("sheet1")
             For c = 0 To dg1.ColumnCount - 1
                 shXl.Cells(1, c + 1) = dg1.Columns(c).HeaderText
             Next
@@ -107,9 +110,22 @@ Public Class DoRepo
             releaseObject(appXL)
             releaseObject(wbXl)
             releaseObject(shXl)
+            appXL = Nothing
             MsgBox("You can find the file report.xls")
             System.Diagnostics.Process.Start("excel.Exe", "report.xls")
         Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            If appXL IsNot Nothing Then
+                Try
+                    If wbXl IsNot Nothing Then wbXl.Close(False)
+                    appXL.Quit()
+                Catch
+                End Try
+                releaseObject(shXl)
+                releaseObject(wbXl)
+                releaseObject(appXL)
+            End If
         End Try
     End Sub
 
