@@ -48,7 +48,7 @@ Partial Public Class IndentReg
                 For c As Integer = 0 To dg1.ColumnCount - 1
                     ' Data starts under the header row: grid row 0 lands on sheet row 2, grid row
                     ' 5 on row 7.
-                    excelsheet.Cells(r + 2, c + 1) = dg1(c, r).Value.ToString()
+                    excelsheet.Cells(r + 2, c + 1) = Convert.ToString(dg1(c, r).Value)
                 Next
             Next
 
@@ -64,6 +64,7 @@ Partial Public Class IndentReg
             ' The file is reopened by name in a new Excel process after the first one has quit.
             System.Diagnostics.Process.Start("excel.Exe", "report.xls")
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
