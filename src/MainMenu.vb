@@ -152,14 +152,14 @@ Public Class MainMenu
             ' The opening balance (column 1) is read only from the first row. Every later day
             ' opens with the previous day's closing. Column 5 is never read.
             C(0).open = CDbl(dss.Tables("cha").Rows(0).Item(1).ToString)
-            C(0).rece = CDbl(dss.Tables("cha").Rows(0).Item(2).ToString)
+            C(0).rece = CDbl(IIf(dss.Tables("cha").Rows(0).Item(2).ToString = "", 0, dss.Tables("cha").Rows(0).Item(2).ToString))
             C(0).InTr = IIf(dss.Tables("cha").Rows(0).Item(6).ToString = "", 0, dss.Tables("cha").Rows(0).Item(6).ToString)
             C(0).FromC = dss.Tables("cha").Rows(0).Item(7).ToString
             C(0).tota = C(0).open + C(0).rece + C(0).InTr
-            C(0).sale = dss.Tables("cha").Rows(0).Item(3).ToString
+            C(0).sale = IIf(dss.Tables("cha").Rows(0).Item(3).ToString = "", 0, dss.Tables("cha").Rows(0).Item(3).ToString)
             C(0).OutTr = IIf(dss.Tables("cha").Rows(0).Item(8).ToString = "", 0, dss.Tables("cha").Rows(0).Item(8).ToString)
             C(0).ToC = dss.Tables("cha").Rows(0).Item(9).ToString
-            C(0).shor = dss.Tables("cha").Rows(0).Item(4).ToString
+            C(0).shor = IIf(dss.Tables("cha").Rows(0).Item(4).ToString = "", 0, dss.Tables("cha").Rows(0).Item(4).ToString)
             ' Closing = total minus outflows. For example, open 10 + received 5 + in-transfer 2 =
             ' 17, then 17 - (sale 8 + out-transfer 1 + shortage 0.5) = 7.5. That closing becomes
             ' the next day's opening.
@@ -205,6 +205,7 @@ Public Class MainMenu
                     C(i).InTr = al
                     C(i).FromC = b
                     C(i).tota = C(i).open + C(i).rece + C(i).InTr
+                    If o = "" Then o = 0
                     C(i).sale = o
                     C(i).OutTr = r4
                     C(i).ToC = tr
@@ -306,6 +307,8 @@ Public Class MainMenu
                 End Try
             Next
         Catch ex As Exception
+            Cursor = Cursors.Default
+            MsgBox(ex.ToString) : Exit Sub
         Finally
             cn.Close()
         End Try
@@ -471,6 +474,7 @@ Public Class MainMenu
             Next
             MsgBox(" Register Successfully Created.")
         Catch ex As Exception
+            MsgBox(ex.ToString)
         Finally
             cn.Close()
         End Try

@@ -85,6 +85,21 @@ Public Class StockRegTests
         End Using
     End Sub
 
+    ' Blank Received, Sale and Shortage count as 0, on the opening row as on later days.
+    <Fact>
+    Public Sub CreateStockRegisterTakesBlankFiguresAsZero()
+        Using db As New TestDb, dlg As New Dialogs(Register)
+            db.Exec("insert into Commo values('PHH_RICE',20,100,'01-04-2025')")
+            db.Exec("create table [PHH_RICE]" & TableCols)
+            db.Exec("insert into [PHH_RICE] values('01-04-2025',100,NULL,NULL,NULL,0,0,'',0,'')")
+            db.Exec("insert into [PHH_RICE] values('05-04-2025',0,50,NULL,0,0,0,'',0,'')")
+            CreateRegister()
+            Dim t = db.Query("select * from [PHH_RICETemp]")
+            Assert.Equal(61, t.Rows.Count)
+            Figures(Pick(t, "31-05-2025", "SDate"), 150, 0, 150, 0, 0, 150, 0, 0)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub MonthlyReturnSumsTheMonthForEveryCommodity()
         Using db As New TestDb, dlg As New Dialogs(Register)
