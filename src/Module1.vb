@@ -66,7 +66,7 @@ Module Module1
                 sitem(i + 1) = ds1.Tables("cha").Rows(i).Item(0).ToString
             Next
         Catch ex As Exception
-
+            MsgBox("Could not load the Commo list: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -85,7 +85,7 @@ Module Module1
                 sitem(i + 1) = ds1.Tables("cha").Rows(i).Item(0).ToString
             Next
         Catch ex As Exception
-
+            MsgBox("Could not load the NonCommo list: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
