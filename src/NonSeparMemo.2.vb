@@ -114,10 +114,10 @@ Partial Public Class NonSeparMemo
                 ds1 = New DataSet
                 r = adp.Fill(ds1, "cha")
                 rema.Items.Clear()
+                rema.Items.Add(" ")
 
                 For i = 0 To r - 1
                     rema.Items.Add(ds1.Tables("cha").Rows(i).Item(0))
-                    rema.Items.Add(" ")
                 Next
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -176,8 +176,8 @@ Partial Public Class NonSeparMemo
     End Sub
 
     Private Sub new_inv_Click(sender As Object, e As System.EventArgs) Handles new_inv.Click
-        ' The date is written as dd-MM-yyyy text, which the picker parses back into a date.
-        cdat.Text = String.Concat(Format(Now.Day, "00"), "-", Format(Now.Month, "00"), "-", Format(Now.Year, "0000"))
+        ' The picker is set to today's date directly, so no text is parsed.
+        cdat.Value = Now.Date
         cnam.Text = ""
         qty0.Text = ""
         amt0.Text = 0

@@ -793,7 +793,8 @@ Partial Class NonSeparMemo
         'cdat
         '
         Me.cdat.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cdat.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.cdat.CustomFormat = "dd-MM-yyyy"
+        Me.cdat.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.cdat.Location = New System.Drawing.Point(78, 33)
         Me.cdat.Name = "cdat"
         Me.cdat.Size = New System.Drawing.Size(103, 22)

@@ -61,6 +61,22 @@ Public Class NonMemoTests
     End Sub
 
     <Fact>
+    Public Sub NewMemoOnAMonthFirstCultureGivesTodayAsDayMonthYear()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f As New NonSeparMemo
+            f.Show()
+            Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Try
+                Ui.Click(f.new_inv)
+                Assert.Equal(Now.ToString("dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture), f.cdat.Text)
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EnterOnMemoNumberLoadsHeaderAndItems()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
