@@ -141,6 +141,38 @@ Public Class NonMemoTests
     End Sub
 
     <Fact>
+    Public Sub DeletingACommodityWithSeveralRowsTakesThemAllOffSale()
+        Using db As New TestDb, dlg As New Dialogs
+            Seed(db)
+            SeedMemo(db, 1)
+            db.Exec("insert into NonMemoItem values(25260001,'OIL',4,50,200,'Ltr')")
+            db.Exec("update [OIL] set Sale=9")
+            Dim f As New NonSeparMemo
+            f.Show()
+            f.cNo.Text = "0001"
+            f.cdat.Text = "05-02-2026"
+            f.qty0.Text = "2"
+            f.cnam.SelectedItem = "OIL"
+            Ui.Click(f.deleList2)
+            Assert.Equal(3.0, Sale(db, "OIL"))
+            Assert.Equal(0L, db.Scalar("select count(*) from NonMemoItem where Commodity='OIL'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewMemoNumberFollowsTheSelectedBusinessOnly()
+        Using db As New TestDb, dlg As New Dialogs
+            Seed(db)
+            SeedMemo(db, 3)
+            db.Exec("insert into NonMemoMaster values(26270009,'05-04-2026','Apr.2026','1st','D1','B1','NA','WB01','','','unlock','R1','RAM STORES','MAIN ROAD')")
+            Dim f As New NonSeparMemo
+            f.Show()
+            Ui.Click(f.cnew)
+            Assert.Equal("0004", f.cNo.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UpdateRewritesHeaderAndMovesSaleToANewDate()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
