@@ -33,30 +33,34 @@ Public Class NonShortage
         Dim osheet As Excel.Worksheet
 
         Dim oMissing As Object = System.Reflection.Missing.Value
+        Dim reportPath As String = Path.GetFullPath("report.xls")
 
-        obook = oExcel.Workbooks.Add(oMissing)
-        osheet = obook.Sheets("sheet1")
+        Try
+            obook = oExcel.Workbooks.Add(oMissing)
+            osheet = obook.Sheets("sheet1")
 
 
-        For colIndex = 0 To dg1.ColumnCount - 1
-            osheet.Cells(1, colIndex + 1) = dg1.Columns(colIndex).HeaderText
-        Next
-        ' The last grid row is the empty new-row placeholder, so it is skipped.
-        For rowIndex = 0 To dg1.RowCount - 2
             For colIndex = 0 To dg1.ColumnCount - 1
-                osheet.Cells(rowIndex + 2, colIndex + 1) = dg1.Item(colIndex, rowIndex).Value.ToString
+                osheet.Cells(1, colIndex + 1) = dg1.Columns(colIndex).HeaderText
             Next
-        Next
-        osheet.SaveAs("report.xls")
-        obook.Close()
-        oExcel.Quit()
-        releaseObject(oExcel)
-        releaseObject(obook)
-        releaseObject(osheet)
+            ' The last grid row is the empty new-row placeholder, so it is skipped.
+            For rowIndex = 0 To dg1.RowCount - 2
+                For colIndex = 0 To dg1.ColumnCount - 1
+                    osheet.Cells(rowIndex + 2, colIndex + 1) = dg1.Item(colIndex, rowIndex).Value.ToString
+                Next
+            Next
+            osheet.SaveAs(reportPath)
+        Finally
+            If obook IsNot Nothing Then obook.Close(False)
+            oExcel.Quit()
+            releaseObject(oExcel)
+            releaseObject(obook)
+            releaseObject(osheet)
+        End Try
 
         MsgBox("You can find the file report.xls")
 
-        Process.Start("excel.Exe", "report.xls")
+        Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -109,9 +113,9 @@ Public Class NonShortage
             If r = 0 Then
                 ' Values are positional. The table's columns must follow the order SDate, Opening,
                 ' Received, Sale, Shortage, then the rest.
-                st = "insert into " & CommodityTable() & " values(?,0,0,0," & Shortage1 & ",0,0,'',0,'')"
+                st = "insert into " & CommodityTable() & " values(?,0,0,0," & Shortage1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",0,0,'',0,'')"
             Else
-                st = "update  " & CommodityTable() & "  set Shortage=" & Shortage1 & " where SDate=?"
+                st = "update  " & CommodityTable() & "  set Shortage=" & Shortage1.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where SDate=?"
             End If
             ' The adapters open and close the connection themselves. Only this command needs it
             ' opened, and Finally closes it.
