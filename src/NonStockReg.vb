@@ -17,37 +17,41 @@ Public Class NonStockReg
         Dim xcellapp As excel.Application
         Dim oMissing As Object = System.Reflection.Missing.Value
         xcellapp = New excel.Application
-        Dim book As Microsoft.Office.Interop.Excel.Workbook
-        Dim sheet1 As Microsoft.Office.Interop.Excel.Worksheet
-        book = xcellapp.Workbooks.Add(oMissing)
-        sheet1 = book.Sheets("sheet1")
-        'For the header:
+        Dim book As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim sheet1 As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim fpath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            book = xcellapp.Workbooks.Add(oMissing)
+            sheet1 = book.Sheets("sheet1")
+            'For the header:
 
-        For i As Integer = 0 To dg1.ColumnCount - 1
-            sheet1.Cells(1, i + 1) = dg1.Columns(i).HeaderText
+            For i As Integer = 0 To dg1.ColumnCount - 1
+                sheet1.Cells(1, i + 1) = dg1.Columns(i).HeaderText
 
-        Next
-
-        '  For the Data:
-        For i As Integer = 0 To dg1.RowCount - 2
-            For j As Integer = 0 To dg1.ColumnCount - 1
-
-                sheet1.Cells(i + 2, j + 1) = dg1.Item(j, i).Value.ToString
             Next
-        Next
 
-        sheet1.SaveAs("report.xls")
-        book.Close()
-        xcellapp.Quit()
+            '  For the Data:
+            For i As Integer = 0 To dg1.RowCount - 2
+                For j As Integer = 0 To dg1.ColumnCount - 1
 
-        Me.releaseObject(xcellapp)
-        Me.releaseObject(book)
-        Me.releaseObject(sheet1)
+                    sheet1.Cells(i + 2, j + 1) = dg1.Item(j, i).Value.ToString
+                Next
+            Next
+
+            sheet1.SaveAs(fpath)
+        Finally
+            If book IsNot Nothing Then book.Close(False)
+            xcellapp.Quit()
+
+            Me.releaseObject(xcellapp)
+            Me.releaseObject(book)
+            Me.releaseObject(sheet1)
+        End Try
 
 
         MsgBox("You can find the file report.xls")
 
-        Process.Start("excel.Exe", "report.xls")
+        Process.Start("excel.Exe", """" & fpath & """")
 
     End Sub
 
@@ -119,7 +123,7 @@ Public Class NonStockReg
                     Dim renote2, renote1 As String
                     'number
                     Dim unit As String = ds2.Tables("cha").Rows(i).Item(4).ToString
-                    st = "select * from " + ty + "Temp where cdate(SDate) between cdate('" + dp1.Text + "') and cdate('" + dp2.Text + "') order by cdate(SDate)"
+                    st = "select * from [" + ty + "Temp] where cdate(SDate) between cdate('" + dp1.Text + "') and cdate('" + dp2.Text + "') order by cdate(SDate)"
                     adp = New OleDbDataAdapter(st, cn)
                     Dim ds As New DataSet
                     Dim r As Integer = adp.Fill(ds, "cha")
@@ -156,11 +160,11 @@ Public Class NonStockReg
                     cmd.Parameters.AddWithValue("?", dp1.Text)
                     cmd.Parameters.AddWithValue("?", dp1.Text)
                     cmd.Parameters.AddWithValue("?", dp2.Text)
-                    cmd.Parameters.AddWithValue("?", unit)
+                    cmd.Parameters.AddWithValue("?", renote1)
                     cmd.Parameters.AddWithValue("?", renote2)
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    MsgBox(ty + ": " + ex.Message)
                 Finally
 
                 End Try
@@ -318,7 +322,7 @@ Public Class NonStockReg
                     cmd.Parameters.AddWithValue("?", sq)
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    MsgBox(ty + ": " + ex.Message)
                 End Try
 
             Next k
@@ -545,7 +549,7 @@ Public Class NonStockReg
                     ty = ds2.Tables("cha").Rows(i).Item(0).ToString
                     Dim tquant, sum, sumq, parcel, template, parcel1, template1, opening As Double
                     Dim renote2, renote1 As String
-                    st = "select * from " + ty + "Temp where cdate(SDate)<=cdate('" + dp2.Text + "') order by cdate(SDate)"
+                    st = "select * from [" + ty + "Temp] where cdate(SDate)<=cdate('" + dp2.Text + "') order by cdate(SDate)"
                     adp = New OleDbDataAdapter(st, cn)
                     Dim ds As New DataSet
                     Dim r As Integer = adp.Fill(ds, "cha")
@@ -580,7 +584,7 @@ Public Class NonStockReg
                     cmd.Parameters.AddWithValue("?", renote2)
                     cmd.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    MsgBox(ty + ": " + ex.Message)
                 Finally
 
                 End Try
@@ -596,7 +600,8 @@ Public Class NonStockReg
             dg1.DataSource = ds1
             dg1.DataMember = "cha"
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
+            Exit Sub
         Finally
             cn.Close()
         End Try

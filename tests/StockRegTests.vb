@@ -280,6 +280,7 @@ Public Class StockRegTests
             Dim f = NonForm(db, #4/1/2025#, #4/30/2025#)
             Ui.Click(f.periodic)
             Assert.Equal("243.000", Pick(Grid(f), "SOAP")("ClosingQty"))
+            Assert.Equal("OIL, ", Pick(Grid(f), "SOAP")("FromCommo"))
             Ui.Click(f.perrepo)
             Dim t = Report()
             Figures(Pick(t, "SOAP"), 200, 100, 305, 50, 2, 243, 5, 10)
