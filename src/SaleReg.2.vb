@@ -6,18 +6,17 @@ Partial Public Class SaleReg
 
         Dim i As Integer
         Dim j As Integer
+        Dim xlApp As excel.Application = Nothing
+        Dim xlWorkBook As excel.Workbook = Nothing
+        Dim xlWorkSheet1 As excel.Worksheet = Nothing
 
         Try
 
             Dim misValue As Object = System.Reflection.Missing.Value
 
-            Dim xlApp As excel.Application = New excel.ApplicationClass()
-
-            Dim xlWorkBook As excel.Workbook
+            xlApp = New excel.ApplicationClass()
 
             xlWorkBook = xlApp.Workbooks.Add(misValue)
-
-            Dim xlWorkSheet1 As excel.Worksheet
 
             xlWorkSheet1 = xlWorkBook.Sheets("sheet1")
 
@@ -74,7 +73,9 @@ Partial Public Class SaleReg
 
             xlWorkSheet1.Cells.EntireColumn.AutoFit()
 
-            xlWorkSheet1.SaveAs("report.xls")
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+
+            xlWorkSheet1.SaveAs(reportPath)
 
             xlWorkBook.Close()
 
@@ -86,11 +87,25 @@ Partial Public Class SaleReg
 
             releaseObject(xlWorkSheet1)
 
+            xlApp = Nothing
+
             MsgBox("You can find the file report.xls")
 
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
         Catch ex As Exception
+
+            MsgBox("Export error." & ex.ToString)
+
+        Finally
+
+            If xlApp IsNot Nothing Then
+                If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+                xlApp.Quit()
+                releaseObject(xlApp)
+                If xlWorkBook IsNot Nothing Then releaseObject(xlWorkBook)
+                If xlWorkSheet1 IsNot Nothing Then releaseObject(xlWorkSheet1)
+            End If
 
         End Try
 
