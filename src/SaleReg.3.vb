@@ -352,7 +352,7 @@ Partial Public Class SaleReg
                 ' Flushes before the current row is added and before month1 changes, so the row
                 ' written carries the previous group's label and totals. The current row then
                 ' starts the new group.
-                If mon <> curMon Then
+                If mon <> curMon Or d3.Year <> d2.Year Then
                     stIns = "insert into SaleRegSumm values('" & period & "','" & month1 & "','" & tno & "'"
                     For i = 0 To noOfField - 1
                         If i < tot.Length - 1 Then
@@ -375,8 +375,9 @@ Partial Public Class SaleReg
                 For i = 9 To n - 1
                     tot(i - 9) += Val(ds.Tables("INV").Rows(p).Item(i).ToString)
                 Next
-                ' Only the month number is compared, not the year.
+                ' Both the month number and the year are compared.
                 mon = curMon
+                d3 = d2
                 month1 = smonth(mon) & d2.Year
             Next
             ' Writes the last group, which no month change ever flushed.

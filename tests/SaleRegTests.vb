@@ -184,6 +184,20 @@ Public Class SaleRegTests
     End Sub
 
     <Fact>
+    Public Sub MonthwiseSalesKeepsTheSameMonthOfTwoYearsApart()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = Seed(db)
+            Memo(db, "MemoMaster", "MemoItem", 20260001, "20-06-2026", "D2", "AAY_RICE", 1, 2)
+            f.dp1.Value = New Date(2025, 6, 1)
+            f.dp2.Value = New Date(2026, 6, 30)
+            Ui.Click(f.monthWise)
+            Dim t = Grid(f.dg1)
+            Assert.Equal({"Jun.2025", "Jun.2026"}, Col(t, "DealerName"))
+            Assert.Equal({"100.00000", "1.00000"}, Col(t, "tQty1"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DayWiseTotalTotalsEachDay()
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Seed(db)
