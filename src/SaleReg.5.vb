@@ -308,8 +308,8 @@ Partial Public Class SaleReg
             Dim update_params As New List(Of String)
 
             For k = 0 To rMemo - 1
-                Me.Enabled = True
-                ' This lets the form repaint and respond during the loop.
+                Me.Enabled = False
+                ' This lets the form repaint during the loop.
                 Application.DoEvents()
                 Dim commodity As String = dsDepo.Tables("cha").Rows(k).Item(0).ToString
                 Dim qty As String = dsDepo.Tables("cha").Rows(k).Item(1).ToString
@@ -396,6 +396,7 @@ Partial Public Class SaleReg
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            Me.Enabled = True
             Me.Cursor = Cursors.Default
             cn.Close()
         End Try
