@@ -79,14 +79,14 @@ Partial Public Class SaleReg
 
 
                     n2 = dsDepo.Tables("cha").Rows(k)(1).ToString()
-                    ' Val reads only the leading number, so a non-numeric amount becomes 0. The
+                    ' The amount is read in the machine culture, so a non-numeric amount becomes 0. The
                     ' amount is then fixed to two decimals, e.g. 1250.5 gives "1250.50".
-                    l = Format(Val(dsDepo.Tables("cha").Rows(k)(3).ToString()), "0.00")
+                    l = Format(If(IsNumeric(dsDepo.Tables("cha").Rows(k)(3)), CDbl(dsDepo.Tables("cha").Rows(k)(3)), 0), "0.00")
 
                     qty = n2
-                    ' If a memo lists the same commodity twice, the later row overwrites the
-                    ' earlier one instead of adding to it.
-                    st = "Update SaleRegTemp set " & QuoteColumn(n) & "=?," & QuoteColumn(n & "_Amount") & "=? where MemoNo=?"
+                    ' If a memo lists the same commodity twice, the later row is added to the
+                    ' earlier one.
+                    st = "Update SaleRegTemp set " & QuoteColumn(n) & "=IIf(" & QuoteColumn(n) & " Is Null,0," & QuoteColumn(n) & ")+?," & QuoteColumn(n & "_Amount") & "=IIf(" & QuoteColumn(n & "_Amount") & " Is Null,0," & QuoteColumn(n & "_Amount") & ")+? where MemoNo=?"
 
 
                     cmd = New OleDbCommand(st, cn)
