@@ -162,12 +162,13 @@ Public Class SaleReg_PRINT
                             adp = New OleDbDataAdapter(st, cn)
                             pds = New DataSet
                             j = adp.Fill(pds, "INV")
-                            Dim cry As New cr2_memoAllPrint
-                            cry.SetDataSource(pds.Tables("INV"))
-                            ' The memo prints straight to the default printer as one uncollated
-                            ' copy, and pages 0 to 0 means all pages. The viewer shows nothing in
-                            ' this branch.
-                            cry.PrintToPrinter(1, False, 0, 0)
+                            Using cry As New cr2_memoAllPrint
+                                cry.SetDataSource(pds.Tables("INV"))
+                                ' The memo prints straight to the default printer as one uncollated
+                                ' copy, and pages 0 to 0 means all pages. The viewer shows nothing in
+                                ' this branch.
+                                cry.PrintToPrinter(1, False, 0, 0)
+                            End Using
                         Catch ex As Exception
                             MsgBox(ex.ToString)
                         End Try
@@ -182,6 +183,7 @@ Public Class SaleReg_PRINT
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 Finally
+                    Me.Cursor = Cursors.Default
                     cn.Close()
                 End Try
             ElseIf type = "TranDist" Then
