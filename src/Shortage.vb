@@ -17,25 +17,31 @@ Public Class Shortage
     Private Sub exp_excel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim xlApp As New Microsoft.Office.Interop.Excel.Application
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = xlApp.Workbooks.Add(misValue)
-        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = xlWorkBook.Sheets("sheet1")
-        Dim i, j As Integer
-        For i = 0 To dg1.ColumnCount - 1
-            xlWorkSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                xlWorkSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            xlWorkBook = xlApp.Workbooks.Add(misValue)
+            xlWorkSheet = xlWorkBook.Sheets("sheet1")
+            Dim i, j As Integer
+            For i = 0 To dg1.ColumnCount - 1
+                xlWorkSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
-        xlWorkSheet.SaveAs("report.xls")
-        xlWorkBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    xlWorkSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+                Next
+            Next
+            xlWorkSheet.SaveAs(reportPath)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
         MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
@@ -74,23 +80,26 @@ Public Class Shortage
                 Exit Sub
             End Try
 
-            st = "select * from " & cnam.Text & " where SDate='" & sdat.Text & "'"
+            st = "select * from " & cnam.Text & " where SDate=?"
             adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("@SDate", sdat.Text)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             If r = 0 Then
-                st = "insert into " & cnam.Text & " values('" & sdat.Text & "',0,0,0," & m1 & ",0,0,'',0,'')"
+                st = "insert into " & cnam.Text & " values(?,0,0,0," & m1 & ",0,0,'',0,'')"
             Else
-                st = "update  " & cnam.Text & "  set Shortage=" & m1 & " where SDate='" & sdat.Text & "'"
+                st = "update  " & cnam.Text & "  set Shortage=" & m1 & " where SDate=?"
             End If
 
             cn.Open()
             cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@SDate", sdat.Text)
             cmd.ExecuteNonQuery()
             MsgBox(" Successfully Shortage Quantity Saved.")
 
-            st = "select Sdate,format(Opening,'0.00000') as OpeningQty,format(Received,'0.00000') as ReceivedQty,format(Sale,'0.00000') as SaleQty,format(Shortage,'0.00000') as ShortageQty from " & cnam.Text & " where SDate='" & sdat.Text & "'"
+            st = "select Sdate,format(Opening,'0.00000') as OpeningQty,format(Received,'0.00000') as ReceivedQty,format(Sale,'0.00000') as SaleQty,format(Shortage,'0.00000') as ShortageQty from " & cnam.Text & " where SDate=?"
             adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("@SDate", sdat.Text)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
 
