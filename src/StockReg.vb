@@ -180,7 +180,7 @@ Public Class StockReg
                     Module1.cmd.ExecuteNonQuery()
 
                 Catch ex As Exception
-
+                    MsgBox(ds.Tables("cha").Rows(j).Item(0).ToString() & " : " & ex.Message)
                 Finally
 
 
@@ -401,7 +401,7 @@ Public Class StockReg
             For Module1.i = 1 To i - 1
                 Dim dt As Date
                 dt = d1.AddDays(Module1.i)
-                Dim datz As String = dt.ToString().Substring(0, 10)
+                Dim datz As String = dt.ToShortDateString()
 
                 Dim datb As String
                 Dim rece As String
@@ -680,6 +680,7 @@ Public Class StockReg
                     Module1.cmd.Parameters.AddWithValue("?", cnam.Text)
                     Module1.cmd.ExecuteNonQuery()
                 Catch ex As Exception
+                    MsgBox(ex.ToString())
 
                 End Try
 
@@ -1008,7 +1009,7 @@ Public Class StockReg
                     Module1.cmd.ExecuteNonQuery()
 
                 Catch ex As Exception
-
+                    MsgBox(ds.Tables("cha").Rows(j).Item(0).ToString() & " : " & ex.Message)
                 Finally
 
 
@@ -1029,7 +1030,8 @@ Public Class StockReg
             dg1.DataMember = "cha"
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString())
+            Exit Sub
         Finally
             Module1.cn.Close()
         End Try
@@ -1279,6 +1281,7 @@ Public Class StockReg
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim sta As String
+        If cMon.SelectedIndex < 0 OrElse cMon.SelectedIndex + 1 >= cMon.Items.Count Then Exit Sub
         sta = cMon.Items.Item(cMon.SelectedIndex + 1)
         MsgBox(sta)
 
@@ -1544,6 +1547,7 @@ Public Class StockReg
                     Module1.cmd.ExecuteNonQuery()
 
                 Catch ex As Exception
+                    MsgBox(ds.Tables("cha").Rows(j).Item(0).ToString() & " : " & ex.Message)
 
                 Finally
 
