@@ -27,28 +27,32 @@ Public Class TransWithDistri
 
     Private Sub exp_excel_Click(sender As Object, e As EventArgs) Handles exp_excel.Click
         Dim oExcel As New Excel.Application
-        Dim oBook As Excel.Workbook
-        Dim oSheet As Excel.Worksheet
+        Dim oBook As Excel.Workbook = Nothing
+        Dim oSheet As Excel.Worksheet = Nothing
         Dim missing As Object = System.Reflection.Missing.Value
-        oBook = oExcel.Workbooks.Add(missing)
-        oSheet = oBook.Sheets("sheet1")
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            oBook = oExcel.Workbooks.Add(missing)
+            oSheet = oBook.Sheets("sheet1")
 
-        For i As Integer = 0 To dg1.ColumnCount - 1
-            oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-        For i As Integer = 0 To dg1.RowCount - 2
-            For j As Integer = 0 To dg1.ColumnCount - 1
-                oSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+            For i As Integer = 0 To dg1.ColumnCount - 1
+                oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
-        oSheet.SaveAs("report.xls")
-        oBook.Close()
-        oExcel.Quit()
-        releaseObject(oExcel)
-        releaseObject(oBook)
-        releaseObject(oSheet)
+            For i As Integer = 0 To dg1.RowCount - 2
+                For j As Integer = 0 To dg1.ColumnCount - 1
+                    oSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+                Next
+            Next
+            oSheet.SaveAs(reportPath)
+        Finally
+            If oBook IsNot Nothing Then oBook.Close(False)
+            oExcel.Quit()
+            releaseObject(oExcel)
+            releaseObject(oBook)
+            releaseObject(oSheet)
+        End Try
         MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub TransferQ_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
@@ -93,6 +97,7 @@ Public Class TransWithDistri
     Private Sub lsave_Click(sender As System.Object, e As System.EventArgs) Handles lsave.Click
         Dim qty, fs As Double
         Dim trsl As String
+        Dim tx As OleDbTransaction = Nothing
         Try
             If tranNo.Text = "" Or cnamF.Text = "" Or disNa.Text = "" Or qty11.Text = "" Or Ono.Text = "" Or amt.Text = "" Then
                 MsgBox("Empty Commodity.")
@@ -166,7 +171,8 @@ Public Class TransWithDistri
 
             End If
             cn.Open()
-            cmd = New OleDbCommand(st, cn)
+            tx = cn.BeginTransaction()
+            cmd = New OleDbCommand(st, cn, tx)
             If r = 0 Then
                 cmd.Parameters.AddWithValue("?", tdat.Text)
                 cmd.Parameters.AddWithValue("?", disNa.Text)
@@ -180,9 +186,9 @@ Public Class TransWithDistri
                 Exit Sub
             End If
 
-            st = "insert into TransferDtoD  values(" & tranNo.Text & ",'" & trsl & "',?,?,?,?," & fs & ",?,?,?,?,?,?)"
+            st = "insert into TransferDtoD  values(" & CLng(tranNo.Text) & ",'" & trsl & "',?,?,?,?," & fs & ",?,?,?,?,?,?)"
             
-            cmd = New OleDbCommand(st, cn)
+            cmd = New OleDbCommand(st, cn, tx)
             cmd.Parameters.AddWithValue("?", tdat.Text)
             cmd.Parameters.AddWithValue("?", Ono.Text)
             cmd.Parameters.AddWithValue("?", disNa.Text)
@@ -194,6 +200,7 @@ Public Class TransWithDistri
             cmd.Parameters.AddWithValue("?", rema.Text)
             cmd.Parameters.AddWithValue("?", add.Text)
             cmd.ExecuteNonQuery()
+            tx.Commit()
             MsgBox(" Successfully Quantity  Transfer Saved.")
             lshow_Click(sender, e)
         Catch ex As Exception
@@ -245,6 +252,7 @@ Public Class TransWithDistri
     Private Sub ldelete_Click(sender As System.Object, e As System.EventArgs) Handles ldelete.Click
         Dim a, qty As Double
         Dim v1, v2 As String
+        Dim tx As OleDbTransaction = Nothing
 
         If MessageBox.Show(" Confirm Delete?", "Delete",
                 MessageBoxButtons.YesNo, MessageBoxIcon.Question,
@@ -310,12 +318,14 @@ Public Class TransWithDistri
             End If
 
             cn.Open()
-            cmd = New OleDbCommand(st, cn)
+            tx = cn.BeginTransaction()
+            cmd = New OleDbCommand(st, cn, tx)
             cmd.Parameters.AddWithValue("?", v2)
             cmd.Parameters.AddWithValue("?", tdat.Text)
             r = cmd.ExecuteNonQuery
             If r = 0 Then
                 MsgBox("check Date and " & cnamF.Text)
+                cn.Close()
                 Exit Sub
             End If
 
@@ -325,9 +335,14 @@ Public Class TransWithDistri
             Exit Sub
         End Try
         Try
-            st = "delete from TransferDtoD where TranNo=" + tranNo.Text.Trim
-            cmd = New OleDbCommand(st, cn)
-            cmd.ExecuteNonQuery()
+            st = "delete from TransferDtoD where TranNo=" & CLng(tranNo.Text.Trim)
+            cmd = New OleDbCommand(st, cn, tx)
+            If cmd.ExecuteNonQuery() = 0 Then
+                tx.Rollback()
+                MsgBox("No Record Found.")
+                Exit Sub
+            End If
+            tx.Commit()
             MsgBox(" Successfully Deleted.")
             lshow_Click(sender, e)
         Catch ex As Exception
@@ -469,7 +484,7 @@ Public Class TransWithDistri
         Try
             type = "TranDist"
             Dim chk As New DataSet
-            st = "select * from TransferDtoD where TranNo=" + tranNo.Text.Trim
+            st = "select * from TransferDtoD where TranNo=" & CLng(tranNo.Text.Trim)
             stPrint = st
             adp = New OleDbDataAdapter(st, cn)
 

@@ -204,6 +204,18 @@ Public Class ShortageRateTests
     End Sub
 
     <Fact>
+    Public Sub TransferSaleThatCannotBeRecordedLeavesTheDaysRowAlone()
+        Using db As New TestDb, dlg As New Dialogs
+            Commodity(db, "RICE")
+            Dim f = Transfer(db, True, 1, "3")
+            f.rat.Text = ""
+            Ui.Click(f.lsave)
+            Assert.Equal({"0", ""}, {Row(db, "RICE", "01-04-2025")("OutTransfer").ToString, Row(db, "RICE", "01-04-2025")("ToCommo").ToString})
+            Assert.Equal(0L, db.Scalar("select count(*) from TransferDtoD"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TransferSaleTwiceOnADayAddsUp()
         Using db As New TestDb, dlg As New Dialogs
             Commodity(db, "RICE")
