@@ -52,7 +52,8 @@ Public Class TransferQ
             Next
         Next
 
-        xlWorkSheet.SaveAs("report.xls")
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        xlWorkSheet.SaveAs(reportPath)
         xlWorkBook.Close()
         xlApp.Quit()
 
@@ -61,7 +62,7 @@ Public Class TransferQ
         releaseObject(xlWorkSheet)
 
         MsgBox("You can find the file report.xls")
-        Process.Start("excel.Exe", "report.xls")
+        Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     ''' <summary>
@@ -73,6 +74,7 @@ Public Class TransferQ
         Dim cn1 As New OleDbConnection("Dsn=RationAddi")
         cn1.Open()
         st = cn1.Database
+        cn1.Close()
         Dim tt = 0
         Dim lval As Integer
         For i = 0 To st.Length - 1
@@ -185,6 +187,8 @@ Public Class TransferQ
         Try
             Dim qn1, qn2, qn3, qn4 As Double
             Dim qn As Integer
+            Dim normTr As OleDbTransaction = Nothing
+            Dim addiDone As Boolean = False
             Try
                 ' And binds tighter than Or, so the quantity is rejected only when all three boxes
                 ' are empty. "0", "00", "000" passes.
@@ -227,6 +231,7 @@ Public Class TransferQ
                     MsgBox(cnamT.Text & "-Additional Commodity has no Opening Balance or still not created. At first check the Additional commodity.")
                     Return
                 End If
+                addiDone = True
                 ' Each commodity table keeps one row per SDate. An existing row for the day gets
                 ' the quantity added to OutTransfer; otherwise a new row is inserted. Matching
                 ' uses the date picker's text.
@@ -243,8 +248,9 @@ Public Class TransferQ
                     st = "update  " & QuoteTable(cnamF.Text) & "  set OutTransfer=OutTransfer+" & qn1 & ", ToCommo=? where SDate=?"
                 End If
                 cn.Open()
+                normTr = cn.BeginTransaction()
 
-                cmd = New OleDbCommand(st, cn)
+                cmd = New OleDbCommand(st, cn, normTr)
                 If r = 0 Then
                     cmd.Parameters.AddWithValue("?", tdat.Text)
                     cmd.Parameters.AddWithValue("?", cnamT.Text & "-Addi")
@@ -255,22 +261,30 @@ Public Class TransferQ
                 r = cmd.ExecuteNonQuery
                 If r = 0 Then
                     MsgBox(cnamF.Text & " is not Created. At first create the commodity from 'Entry Opening Balance'.")
+                    addiUpdate("delete", qn1)
                     Return
                 End If
                 ' TransferQty columns: TranNo, date, time, normal commodity, additional commodity,
                 ' quantity. The grid and the delete handler rely on this order.
                 st = "insert into TransferQty  values(?,?,?,?,?," & qn1 & ")"
-                cmd = New OleDbCommand(st, cn)
+                cmd = New OleDbCommand(st, cn, normTr)
                 cmd.Parameters.AddWithValue("?", tranNo.Text)
                 cmd.Parameters.AddWithValue("?", tdat.Text)
                 cmd.Parameters.AddWithValue("?", ttim.Text)
                 cmd.Parameters.AddWithValue("?", cnamF.Text)
                 cmd.Parameters.AddWithValue("?", cnamT.Text)
                 cmd.ExecuteNonQuery()
+                normTr.Commit()
+                addiDone = False
                 MsgBox(" Successfully Quantity  Transfer Saved.")
                 lshow_Click(sender, e)
             Catch ex As Exception
-                MsgBox("Commodity already present.")
+                If addiDone Then
+                    addiUpdate("delete", qn1)
+                    MsgBox("Transfer not saved. Check Transfer Number and Commodity.")
+                Else
+                    MsgBox("Commodity already present.")
+                End If
             End Try
         Finally
             cn.Close()
@@ -324,7 +338,8 @@ Public Class TransferQ
                     st = "update  " & QuoteTable(cnamT.Text) & "  set InTransfer=InTransfer+" & qn & ", FromCommo=? where SDate=?"
                 End If
                 cn1.Open()
-                cmd1 = New OleDbCommand(st, cn1)
+                Dim tr1 As OleDbTransaction = cn1.BeginTransaction()
+                cmd1 = New OleDbCommand(st, cn1, tr1)
                 If r = 0 Then
                     cmd1.Parameters.AddWithValue("?", tdat.Text)
                     cmd1.Parameters.AddWithValue("?", cnamF.Text & "-NFSA")
@@ -339,13 +354,14 @@ Public Class TransferQ
                     Return 0
                 End If
                 st = "insert into ReceiveQty  values(?,?,?,?,?," & qn & ")"
-                cmd1 = New OleDbCommand(st, cn1)
+                cmd1 = New OleDbCommand(st, cn1, tr1)
                 cmd1.Parameters.AddWithValue("?", tranNo.Text)
                 cmd1.Parameters.AddWithValue("?", tdat.Text)
                 cmd1.Parameters.AddWithValue("?", ttim.Text)
                 cmd1.Parameters.AddWithValue("?", cnamF.Text)
                 cmd1.Parameters.AddWithValue("?", cnamT.Text)
                 r = cmd1.ExecuteNonQuery
+                tr1.Commit()
                 cn1.Close()
             ElseIf oper = "delete" Then
                 ' Delete needs an existing row for the transfer's date, since it rewrites that
@@ -447,6 +463,14 @@ Public Class TransferQ
                 MsgBox(cnamF.Text & " Opening Balance is not created. Use 'Opening Balance Entry' option to create Opening Balance.")
                 Return
             End If
+            st = "select * from TransferQty where TranNo=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", tranNo.Text.Trim)
+            ds1 = New DataSet
+            If adp.Fill(ds1, "cha") = 0 Then
+                MsgBox("Transfer Number not found. Select the transfer from the list.")
+                Return
+            End If
 
         Catch ex As Exception
             MsgBox(cnamF.Text & " is not Created. Use 'New Commodity' Button to Create the Commodity." & ex.ToString)
@@ -454,6 +478,7 @@ Public Class TransferQ
         End Try
         ' Order matters: the normal table's existence is checked first, then the additional side
         ' is reversed, then the normal side, and only then is the TransferQty row removed.
+        Dim qDel As Double = qn1
         If addiUpdate("delete", qn1) = 0 Then
             MsgBox(cnamT.Text & "-Additional Commodity has no Opening Balance or still not created. At first check the Additional commodity.")
             Return
@@ -467,6 +492,7 @@ Public Class TransferQ
             r = adp.Fill(ds1, "cha")
             If r = 0 Then
                 MsgBox("Check Data Properly.")
+                addiUpdate("save", qDel)
                 Return
             End If
             Dim a As String = ds1.Tables("cha").Rows(0)(9).ToString() + "-Addi"
@@ -484,10 +510,12 @@ Public Class TransferQ
             r = cmd.ExecuteNonQuery
             If r = 0 Then
                 MsgBox("check Date and " & cnamF.Text)
+                addiUpdate("save", qDel)
                 Return
             End If
         Catch ex As Exception
             MsgBox(cnamF.Text & ex.ToString)
+            addiUpdate("save", qDel)
             cn.Close()
             Return
         End Try
