@@ -191,6 +191,12 @@ Partial Public Class TruckReport
                 If rate = "" Then
                     rate = 0
                 End If
+                If lrate = "" Then
+                    lrate = 0
+                End If
+                If urate = "" Then
+                    urate = 0
+                End If
                 st = "select format(sum(Qty),'0.00000'),sum(Amount) from MemoItem where MemoNo=" & mm
                 adp = New OleDbDataAdapter(st, cn)
                 dsDepo = New DataSet

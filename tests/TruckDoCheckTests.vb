@@ -243,6 +243,18 @@ Public Class TruckDoCheckTests
     End Sub
 
     <Fact>
+    Public Sub DistributionSummaryWithAnEmptyLoadingRate()
+        Using db As New TestDb, dlg As New Dialogs
+            Seed(db)
+            db.Exec("update RateDealer set LoadingRate=null where DealerCode='DL2'")
+            Dim f = Truck()
+            f.cb2.Checked = True : f.ltno.Text = "WB03"
+            Ui.Click(f.summa)
+            Assert.Equal({"8.4"}, Col(Grid(f.dg2), "Cha"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MonthwiseChargeSumsTheCharge()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
