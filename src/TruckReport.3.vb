@@ -41,7 +41,7 @@ Partial Public Class TruckReport
             Dim no As Double
             ' Splits the total into a whole part, two digits and three digits by scaling to five
             ' decimals. For 12.34567, no is 1234567, which gives 12, 34 and 567.
-            no = 100000 * res1
+            no = Math.Round(100000 * res1)
             totqty11.Text = Format(Int(no / 100000), "0")
             totqty21.Text = Format(Int(no / 1000) Mod 100, "00")
             totqty31.Text = Format(no Mod 1000, "000")
@@ -82,7 +82,7 @@ Partial Public Class TruckReport
                 res1 = res1 + dsDepo.Tables("cha").Rows(i).Item(4).ToString
             Next
             Dim no As Double
-            no = 100000 * res1
+            no = Math.Round(100000 * res1)
             totqty11.Text = Format(Int(no / 100000), "0")
             totqty21.Text = Format(Int(no / 1000) Mod 100, "00")
             totqty31.Text = Format(no Mod 1000, "000")
@@ -124,7 +124,7 @@ Partial Public Class TruckReport
                 res1 = res1 + dsDepo.Tables("cha").Rows(i).Item(1).ToString
             Next
             Dim no As Double
-            no = 100000 * res1
+            no = Math.Round(100000 * res1)
             totqty11.Text = Format(Int(no / 100000), "0")
             totqty21.Text = Format(Int(no / 1000) Mod 100, "00")
             totqty31.Text = Format(no Mod 1000, "000")
@@ -170,7 +170,7 @@ Partial Public Class TruckReport
                 res = res + ds1.Tables("cha").Rows(i).Item(1).ToString
             Next
             Dim no1 As Double
-            no1 = 100000 * res
+            no1 = Math.Round(100000 * res)
             dtotqty11.Text = Format(Int(no1 / 100000), "0")
             dtotqty21.Text = Format(Int(no1 / 1000) Mod 100, "00")
             dtotqty31.Text = Format(no1 Mod 1000, "000")
@@ -252,7 +252,7 @@ Partial Public Class TruckReport
                 res1 = res1 + dsDepo.Tables("cha").Rows(i).Item(2).ToString
             Next
             Dim no As Double
-            no = 100000 * res1
+            no = Math.Round(100000 * res1)
             totqty11.Text = Format(Int(no / 100000), "0")
             totqty21.Text = Format(Int(no / 1000) Mod 100, "00")
             totqty31.Text = Format(no Mod 1000, "000")
@@ -318,7 +318,7 @@ Partial Public Class TruckReport
                 res1 = res1 + ds.Tables("cha").Rows(i).Item(2).ToString
             Next
             Dim no As Double
-            no = 100000 * res1
+            no = Math.Round(100000 * res1)
             totqty11.Text = Format(Int(no / 100000), "0")
             totqty21.Text = Format(Int(no / 1000) Mod 100, "00")
             totqty31.Text = Format(no Mod 1000, "000")
@@ -341,7 +341,7 @@ Partial Public Class TruckReport
                 res1 = res1 + ds1.Tables("cha").Rows(i).Item(1).ToString
             Next
 
-            no = 100000 * res1
+            no = Math.Round(100000 * res1)
             dtotqty11.Text = Format(Int(no / 100000), "0")
             dtotqty21.Text = Format(Int(no / 1000) Mod 100, "00")
             dtotqty31.Text = Format(no Mod 1000, "000")

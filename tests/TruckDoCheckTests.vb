@@ -107,6 +107,19 @@ Public Class TruckDoCheckTests
     End Sub
 
     <Fact>
+    Public Sub LiftingDetailTotalOfSmallQuantitiesSplitsExactly()
+        Using db As New TestDb, dlg As New Dialogs
+            Seed(db)
+            db.Exec("insert into DoQtyLifted values('D1','13-01-2025','12:00','WB05',0.3,1)")
+            db.Exec("insert into DoQtyLifted values('D1','14-01-2025','12:00','WB05',0.03,0)")
+            Dim f = Truck()
+            f.cb1.Checked = True : f.ltno.Text = "WB05"
+            Ui.Click(f.liftAll)
+            Assert.Equal({"0", "33", "000"}, {f.totqty11.Text, f.totqty21.Text, f.totqty31.Text})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LiftingDetailWithCharges()
         Using db As New TestDb, dlg As New Dialogs
             Seed(db)
