@@ -16,13 +16,27 @@ Partial Public Class TruckReport
         End Try
     End Sub
 
+    Private Sub closeExcel(ByVal xa As Excel.ApplicationClass, ByVal xw As Excel.Workbook)
+        Try
+            If xw IsNot Nothing Then xw.Close(False)
+        Catch
+        End Try
+        Try
+            If xa IsNot Nothing Then xa.Quit()
+        Catch
+        End Try
+    End Sub
+
 
     Private Sub exp_excel_Click(sender As Object, e As EventArgs) Handles exp_excel.Click
+        Dim xa As Excel.ApplicationClass = Nothing
+        Dim xw As Excel.Workbook = Nothing
+        Dim xs As Excel.Worksheet = Nothing
         Try
             Dim obj As Object = Reflection.Missing.Value
-            Dim xa As New Excel.ApplicationClass()
-            Dim xw As Excel.Workbook = xa.Workbooks.Add(obj)
-            Dim xs As Excel.Worksheet = xw.Sheets("sheet1")
+            xa = New Excel.ApplicationClass()
+            xw = xa.Workbooks.Add(obj)
+            xs = xw.Sheets("sheet1")
 
             Dim c As Integer
             For c = 0 To dg1.ColumnCount - 1
@@ -42,17 +56,22 @@ Partial Public Class TruckReport
                 Next
             Next
 
-            xs.SaveAs("report.xls")
+            Dim fp As String = System.IO.Path.GetFullPath("report.xls")
+            xs.SaveAs(fp)
             xw.Close()
             xa.Quit()
             releaseObject(xa)
             releaseObject(xw)
             releaseObject(xs)
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & fp & """")
 
         Catch ex As Exception
-
+            closeExcel(xa, xw)
+            releaseObject(xs)
+            releaseObject(xw)
+            releaseObject(xa)
+            MsgBox(ex.ToString)
         End Try
     End Sub
 
@@ -320,11 +339,14 @@ Partial Public Class TruckReport
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        Dim xa As Excel.ApplicationClass = Nothing
+        Dim xw As Excel.Workbook = Nothing
+        Dim xs As Excel.Worksheet = Nothing
         Try
             Dim obj As Object = Reflection.Missing.Value
-            Dim xa As New Excel.ApplicationClass()
-            Dim xw As Excel.Workbook = xa.Workbooks.Add(obj)
-            Dim xs As Excel.Worksheet = xw.Sheets("sheet1")
+            xa = New Excel.ApplicationClass()
+            xw = xa.Workbooks.Add(obj)
+            xs = xw.Sheets("sheet1")
 
             Dim c As Integer
             For c = 0 To dg2.ColumnCount - 1
@@ -343,16 +365,21 @@ Partial Public Class TruckReport
             Next
 
 
-            xs.SaveAs("report.xls")
+            Dim fp As String = System.IO.Path.GetFullPath("report.xls")
+            xs.SaveAs(fp)
             xw.Close()
             xa.Quit()
             releaseObject(xa)
             releaseObject(xw)
             releaseObject(xs)
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & fp & """")
 
         Catch ex As Exception
+            closeExcel(xa, xw)
+            releaseObject(xs)
+            releaseObject(xw)
+            releaseObject(xa)
             MsgBox(ex.ToString)
 
         End Try
