@@ -173,6 +173,22 @@ Public Class CashMemo_PRINT
             cn.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Closes and disposes the report documents bound to the viewers when the form closes.
+    ''' </summary>
+    Private Sub CashMemo_PRINT_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim sources() As Object = {CRV1.ReportSource, CRV3.ReportSource}
+        CRV1.ReportSource = Nothing
+        CRV3.ReportSource = Nothing
+        For Each src As Object In sources
+            Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(src, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            If doc IsNot Nothing Then
+                doc.Close()
+                doc.Dispose()
+            End If
+        Next
+    End Sub
 End Class
 
 ''' <summary>

@@ -28,6 +28,11 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             _data = dataTable
         End Sub
 
+        ''' <summary>Lets go of the report's data.</summary>
+        Public Sub Close()
+            _data = Nothing
+        End Sub
+
         ''' <summary>Prints each copy as the report's name, a header line and one tab-separated line a row.</summary>
         Public Sub PrintToPrinter(ByVal nCopies As Integer, ByVal collated As Boolean, ByVal startPageN As Integer, ByVal endPageN As Integer)
             For copy As Integer = 1 To Math.Max(1, nCopies)
