@@ -30,14 +30,15 @@ Public Class checkRegister
                 ws.Cells(j + 2, k + 1) = dg1(k, j).Value.ToString()
             Next
         Next
-        ws.SaveAs("report.xls")
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        ws.SaveAs(reportPath)
         wb.Close()
         app.Quit()
         releaseObject(app)
         releaseObject(wb)
         releaseObject(ws)
         MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
     Private Sub dgSum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgSum.Click
         'Get the count of selected cells.
@@ -239,9 +240,9 @@ Public Class checkRegister
                 st = st + " where MemoNo=" & mNo
                 cmd = New OleDbCommand(st, cn)
                 Try
-                    cmd.ExecuteNonQuery()
+                    If rrr > 0 Then cmd.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    MsgBox("Memo No " & mNo & " not updated in SaleRegTemp: " & ex.Message)
                 End Try
                 ' checkReg gets the same rows and quantities as SaleRegTemp and keeps its columns
                 ' between runs. prin_Click reads it back for printing.
@@ -256,7 +257,11 @@ Public Class checkRegister
                 Next
                 st = st + " where MemoNo=" & mNo
                 cmd = New OleDbCommand(st, cn)
-                cmd.ExecuteNonQuery()
+                Try
+                    If rrr > 0 Then cmd.ExecuteNonQuery()
+                Catch ex As Exception
+                    MsgBox("Memo No " & mNo & " not updated in checkReg: " & ex.Message)
+                End Try
             Next
 
             If rd1.Checked = True Then
@@ -545,7 +550,7 @@ Public Class checkRegister
             mat = ""
             For k = 0 To kk - 1
                 ' DoEvents lets the form repaint during long memo lists.
-                Me.Enabled = True
+                Me.Enabled = False
                 System.Windows.Forms.Application.DoEvents()
                 Dim comm, qty, amount As String
                 comm = dsDepo.Tables("cha").Rows(k)(0).ToString
@@ -607,6 +612,7 @@ Public Class checkRegister
         Catch ex As Exception
             MsgBox(ex.ToString())
         Finally
+            Me.Enabled = True
             Me.Cursor = Cursors.Default
             cn.Close()
         End Try
