@@ -439,4 +439,16 @@ Public Class SaleReg_PRINT
 
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Closes and disposes the report document bound to the viewer when the form closes.
+    ''' </summary>
+    Private Sub SaleReg_PRINT_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim doc As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(CRV1.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        CRV1.ReportSource = Nothing
+        If doc IsNot Nothing Then
+            doc.Close()
+            doc.Dispose()
+        End If
+    End Sub
 End Class
