@@ -83,8 +83,8 @@ Public Class MainMenu
     ''' <summary>
     ''' Rebuilds the table named cna &amp; "Temp" with one row for each calendar day, from the first
     ''' stored row's date through endDat. It relies on the shared cn, st, cmd, adp, r and p, and on
-    ''' startDat and endDat being set by the caller. The commodity name is put straight into the SQL
-    ''' as a table name, so it must be a valid table identifier.
+    ''' startDat and endDat being set by the caller. The commodity name is put into the SQL in brackets
+    ''' as a table name, so it must not hold a "]".
     ''' </summary>
     Sub stockR(ByVal cna As String)
         Try
@@ -93,7 +93,7 @@ Public Class MainMenu
                 cn.Open()
                 ' A failed drop is ignored, so the first run, when the table does not yet exist,
                 ' still goes on to create it.
-                st = "drop table " & cna & "Temp"
+                st = "drop table [" & cna & "Temp]"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
@@ -103,7 +103,7 @@ Public Class MainMenu
             Try
                 cn.Open()
                 ' Column order here must match the value order in the insert below.
-                st = "CREATE TABLE " & cna & "Temp(SDate text , Opening Number, Received Number, Total Number, Sale Number, Shortage Number, Closing Number,InTransfer Number,FromCommo Text,OutTransfer Number,ToCommo Text)"
+                st = "CREATE TABLE [" & cna & "Temp](SDate text , Opening Number, Received Number, Total Number, Sale Number, Shortage Number, Closing Number,InTransfer Number,FromCommo Text,OutTransfer Number,ToCommo Text)"
                 cmd = New OleDb.OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
@@ -115,9 +115,9 @@ Public Class MainMenu
                 ' With no opening date set, all rows are taken. The day range still ends at
                 ' endDat.
                 If startDat = "" Then
-                    st = "select * from " & cna & " order by cdate(SDate)"
+                    st = "select * from [" & cna & "] order by cdate(SDate)"
                 Else
-                    st = "select * from " & cna & " where cdate(SDate)>=cdate(?)" _
+                    st = "select * from [" & cna & "] where cdate(SDate)>=cdate(?)" _
                           + " and cdate(SDate)<=cdate(?) " _
                           + " order by cdate(SDate)"
                 End If
@@ -227,11 +227,11 @@ Public Class MainMenu
             Next
 
             cn.Open()
-            st = "delete from " & cna & "Temp"
+            st = "delete from [" & cna & "Temp]"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.ExecuteNonQuery()
             For i = 0 To days - 1
-                st = "insert into " & cna & "Temp" _
+                st = "insert into [" & cna & "Temp]" _
                         + " values(?," & Format(C(i).open, "0.00000") & "," & Format(C(i).rece, "0.00000") & "," & Format(C(i).tota, "0.00000") _
                         & "," & Format(C(i).sale, "0.00000") & "," & Format(C(i).shor, "0.00000") & "," & Format(C(i).clos, "0.00000") & "," & Format(C(i).InTr, "0.00000") & ",?," & Format(C(i).OutTr, "0.00000") & ",?)"
                 ' OLE DB binds ? markers by position, so the parameters must be added in the order
