@@ -168,9 +168,9 @@ Public Class MainMenu
             For i = 1 To days - 1
                 Dim daT As New Date
                 daT = less.AddDays(i)
-                ' This string is compared as text with the stored SDate. The first ten characters
-                ' of the current culture's date text must therefore match how dates were saved.
-                Dim datt As String = daT.ToString.Substring(0, 10)
+                ' This string is compared as text with the stored SDate. The current culture's
+                ' short date must therefore match how dates were saved.
+                Dim datt As String = daT.ToShortDateString()
                 Dim d, r4, e, o, b, al, sh, tr As String
                 ' Once the stored rows run out, each remaining day carries the closing balance
                 ' forward with zero movement.
