@@ -86,9 +86,9 @@ Public Class Shortage
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             If r = 0 Then
-                st = "insert into " & cnam.Text & " values(?,0,0,0," & m1 & ",0,0,'',0,'')"
+                st = "insert into " & cnam.Text & " values(?,0,0,0," & m1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",0,0,'',0,'')"
             Else
-                st = "update  " & cnam.Text & "  set Shortage=" & m1 & " where SDate=?"
+                st = "update  " & cnam.Text & "  set Shortage=" & m1.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where SDate=?"
             End If
 
             cn.Open()
