@@ -30,32 +30,36 @@ Public Class StockReg
         Dim j As Integer
 
         Dim oExcel As New Excel.Application
-        Dim oBook As Excel.Workbook
-        Dim oSheet As Excel.Worksheet
-        oBook = oExcel.Workbooks.Add
-        oSheet = oBook.Sheets("sheet1")
+        Dim oBook As Excel.Workbook = Nothing
+        Dim oSheet As Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            oBook = oExcel.Workbooks.Add
+            oSheet = oBook.Sheets("sheet1")
 
-        For i = 0 To dg1.ColumnCount - 1
-            oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-
-
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                oSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+            For i = 0 To dg1.ColumnCount - 1
+                oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
 
-        oSheet.SaveAs("report.xls")
-        oBook.Close()
-        oExcel.Quit()
 
-        releaseObject(oExcel)
-        releaseObject(oBook)
-        releaseObject(oSheet)
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    oSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+                Next
+            Next
+
+            oSheet.SaveAs(reportPath)
+        Finally
+            If oBook IsNot Nothing Then oBook.Close(False)
+            oExcel.Quit()
+
+            releaseObject(oExcel)
+            releaseObject(oBook)
+            releaseObject(oSheet)
+        End Try
         MsgBox("You can find the file report.xls")
 
-        Process.Start("excel.Exe", "report.xls")
+        Process.Start("excel.Exe", """" & reportPath & """")
 
     End Sub
 
