@@ -534,33 +534,37 @@ Public Class RateChange
 
             Dim misValue As Object = System.Reflection.Missing.Value
             Dim oExcel As New excel.Application
-            Dim oBooks As excel.Workbook
-            Dim oSheet As excel.Worksheet
-            oBooks = oExcel.Workbooks.Add(misValue)
-            oSheet = oBooks.Sheets("sheet1")
-            Dim i, j As Integer
-            For i = 0 To dg1.ColumnCount - 1
-                oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-            Next
-            ' Stops before the last grid row, which is the blank new-entry row. A cell holding
-            ' DBNull exports as "".
-            For j = 0 To dg1.RowCount - 2
+            Dim oBooks As excel.Workbook = Nothing
+            Dim oSheet As excel.Worksheet = Nothing
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+            Try
+                oBooks = oExcel.Workbooks.Add(misValue)
+                oSheet = oBooks.Sheets("sheet1")
+                Dim i, j As Integer
                 For i = 0 To dg1.ColumnCount - 1
-                    oSheet.Cells(j + 2, i + 1) = dg1.Item(i, j).Value.ToString
+                    oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
                 Next
-            Next
-            ' Each export overwrites the same report.xls, which is then opened in Excel.
-            oSheet.SaveAs("report.xls")
-            oBooks.Close()
-            oExcel.Quit()
-            releaseObject(oExcel)
-            releaseObject(oBooks)
-            releaseObject(oSheet)
+                ' Stops before the last grid row, which is the blank new-entry row. A cell holding
+                ' DBNull exports as "".
+                For j = 0 To dg1.RowCount - 2
+                    For i = 0 To dg1.ColumnCount - 1
+                        oSheet.Cells(j + 2, i + 1) = dg1.Item(i, j).Value.ToString
+                    Next
+                Next
+                ' Each export overwrites the same report.xls, which is then opened in Excel.
+                oSheet.SaveAs(reportPath)
+            Finally
+                If oBooks IsNot Nothing Then oBooks.Close(False)
+                oExcel.Quit()
+                releaseObject(oExcel)
+                releaseObject(oBooks)
+                releaseObject(oSheet)
+            End Try
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         End Try
     End Sub
 
@@ -569,30 +573,34 @@ Public Class RateChange
 
             Dim misValue As Object = System.Reflection.Missing.Value
             Dim oExcel As New excel.Application
-            Dim oBooks As excel.Workbook
-            Dim oSheet As excel.Worksheet
-            oBooks = oExcel.Workbooks.Add(misValue)
-            oSheet = oBooks.Sheets("sheet1")
-            Dim i, j As Integer
-            For i = 0 To dg2.ColumnCount - 1
-                oSheet.Cells(1, i + 1) = dg2.Columns(i).HeaderText
-            Next
-            For j = 0 To dg2.RowCount - 2
+            Dim oBooks As excel.Workbook = Nothing
+            Dim oSheet As excel.Worksheet = Nothing
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+            Try
+                oBooks = oExcel.Workbooks.Add(misValue)
+                oSheet = oBooks.Sheets("sheet1")
+                Dim i, j As Integer
                 For i = 0 To dg2.ColumnCount - 1
-                    oSheet.Cells(j + 2, i + 1) = dg2.Item(i, j).Value.ToString
+                    oSheet.Cells(1, i + 1) = dg2.Columns(i).HeaderText
                 Next
-            Next
-            oSheet.SaveAs("report.xls")
-            oBooks.Close()
-            oExcel.Quit()
-            releaseObject(oExcel)
-            releaseObject(oBooks)
-            releaseObject(oSheet)
+                For j = 0 To dg2.RowCount - 2
+                    For i = 0 To dg2.ColumnCount - 1
+                        oSheet.Cells(j + 2, i + 1) = dg2.Item(i, j).Value.ToString
+                    Next
+                Next
+                oSheet.SaveAs(reportPath)
+            Finally
+                If oBooks IsNot Nothing Then oBooks.Close(False)
+                oExcel.Quit()
+                releaseObject(oExcel)
+                releaseObject(oBooks)
+                releaseObject(oSheet)
+            End Try
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         End Try
     End Sub
 
