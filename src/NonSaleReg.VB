@@ -195,7 +195,7 @@ Public Class NonSaleReg
                 Dim Truck As String = ds11.Tables("cha").Rows(i).Item(12).ToString
                 Dim NoOfHead As String = ds11.Tables("cha").Rows(i).Item(13).ToString
 
-                st = "select  Commodity,Qty as Quantity,Rate,Amount from NonMemoItem where MemoNo=?"
+                st = "select  Commodity,Sum(Qty) as Quantity,Max(Rate) as Rate,Sum(Amount) as Amount from NonMemoItem where MemoNo=? group by Commodity"
                 adp = New OleDbDataAdapter(st, cn)
                 adp.SelectCommand.Parameters.AddWithValue("?", DealerCode)
                 dsDepo = New DataSet

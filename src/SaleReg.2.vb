@@ -465,7 +465,7 @@ Partial Public Class SaleReg
                 Dim vehicle As String = ds.Tables("cha").Rows(i).Item(12).ToString
                 Dim noOf As String = ds.Tables("cha").Rows(i).Item(13).ToString
 
-                st = "select  Commodity,Qty as Quantity,Rate,Amount from MemoItem where MemoNo=?"
+                st = "select  Commodity,Sum(Qty) as Quantity,Max(Rate) as Rate,Sum(Amount) as Amount from MemoItem where MemoNo=? group by Commodity"
 
                 adp = New OleDb.OleDbDataAdapter(st, cn)
                 adp.SelectCommand.Parameters.AddWithValue("@memoNo", memo)
@@ -491,8 +491,7 @@ Partial Public Class SaleReg
                     cname = ds1.Tables("cha").Rows(p).Item(0).ToString
 
 
-                    ' Only the first item line for a commodity is taken. Any later line for the
-                    ' same commodity is not added.
+                    ' The item query sums each commodity's lines, so one line matches.
                     For k = 0 To pc - 1
 
                         Dim cn1 As String = dsDepo.Tables("cha").Rows(k).Item(0).ToString

@@ -279,7 +279,7 @@ Partial Public Class SaleReg
             cmd = New OleDbCommand(st, cn)
             cmd.ExecuteNonQuery()
 
-            st = "select  Commodity,Qty,Rate,Amount,MemoNo from MemoItem where MemoNo in(select MemoNo from MemoMaster where cdate(MemoDate) between cdate(?) and cdate(?)) order by MemoNo"
+            st = "select  Commodity,Sum(Qty),Max(Rate),Sum(Amount),MemoNo from MemoItem where MemoNo in(select MemoNo from MemoMaster where cdate(MemoDate) between cdate(?) and cdate(?)) group by MemoNo,Commodity order by MemoNo"
 
             adp = New OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("?", dp1.Text)
@@ -483,12 +483,12 @@ Partial Public Class SaleReg
                     Dim amount As String = Format(Val(dsDepo.Tables("cha").Rows(k).Item(3).ToString), "0.00")
                     Dim amountDouble As Double = (qty)
 
-                    ' This sets rather than adds, so if a memo lists the same commodity twice the
-                    ' later quantity is kept.
-                    st = "Update SaleRegTemp set " & QuoteName(commodity) & "=? where MemoNo=?"
+                    ' If a memo lists the same commodity twice, the later quantity is added to the
+                    ' earlier one.
+                    st = "Update SaleRegTemp set " & QuoteName(commodity) & "=IIf(" & QuoteName(commodity) & " Is Null,0," & QuoteName(commodity) & ")+? where MemoNo=?"
 
                     cmd = New OleDbCommand(st, cn)
-                    cmd.Parameters.AddWithValue("?", qty)
+                    cmd.Parameters.AddWithValue("?", CDbl(qty))
                     cmd.Parameters.AddWithValue("?", memoNo)
                     cmd.ExecuteNonQuery()
                 Next

@@ -219,7 +219,7 @@ Public Class checkRegister
             For i = 0 To r1 - 1
                 Dim mNo As String
                 mNo = dsMemo.Tables("cha").Rows(i)(0).ToString
-                st = "select  Commodity,Qty,Rate,Amount from MemoItem where MemoNo=" & mNo
+                st = "select  Commodity,Sum(Qty),Max(Rate),Sum(Amount) from MemoItem where MemoNo=" & mNo & " group by Commodity"
                 adp = New OleDbDataAdapter(st, cn)
                 dsDepo = New DataSet
                 Dim rrr As Integer
@@ -523,9 +523,9 @@ Public Class checkRegister
             cmd.ExecuteNonQuery()
 
             If rd2.Checked Then
-                st = "select  Commodity,Qty,Rate,Amount,MemoNo from MemoItem where MemoNo in(select MemoNo from MemoMaster where cdate(MemoDate) between cdate('" & dp1.Text & "') and cdate('" & dp2.Text & "')) order by MemoNo"
+                st = "select  Commodity,Sum(Qty),Max(Rate),Sum(Amount),MemoNo from MemoItem where MemoNo in(select MemoNo from MemoMaster where cdate(MemoDate) between cdate('" & dp1.Text & "') and cdate('" & dp2.Text & "')) group by MemoNo,Commodity order by MemoNo"
             Else
-                st = "select  Commodity,Qty,Rate,Amount,MemoNo from MemoItem where MemoNo in(select MemoNo from MemoMaster where forMonth=? and forWeek=?) order by MemoNo"
+                st = "select  Commodity,Sum(Qty),Max(Rate),Sum(Amount),MemoNo from MemoItem where MemoNo in(select MemoNo from MemoMaster where forMonth=? and forWeek=?) group by MemoNo,Commodity order by MemoNo"
             End If
             adp = New OleDbDataAdapter(st, cn)
             If Not rd2.Checked Then

@@ -337,6 +337,22 @@ Public Class SaleRegTests
     End Sub
 
     <Fact>
+    Public Sub RegistersAddUpACommodityListedTwiceOnAMemo()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = Seed(db)
+            db.Exec("insert into MemoItem values(20250001,'AAY_RICE',5,2,10,0)")
+            Ui.Click(f.Button6)
+            Assert.Equal("15", Col(Grid(f.dg1), "AAY_RICE")(0))
+            Ui.Click(f.Button7)
+            Assert.Equal({"15", "30"}, {Col(Grid(f.dg1), "AAY_RICE")(0), Col(Grid(f.dg1), "AAY_RICE_Amount")(0)})
+            Ui.Click(f.detail)
+            Assert.Equal("15", Col(db.Query("select * from SaleRegTempTem order by MemoNo"), "AAY_RICE_Qty")(0))
+            Ui.Click(f.Button5)
+            Assert.Equal({"15", "30"}, {Col(Printed(), "AAY_RICE_Qty")(0), Col(Printed(), "AAY_RICE_Amount")(0)})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub BlockwiseSaleReportTotalsEachBlockAndCommodity()
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Seed(db)
