@@ -764,7 +764,7 @@ h1:
                 Dim currDate As Date = INV.Tables("INV").Rows(p).Item(0).ToString
                 Dim CURRmonth As Integer = currDate.Month
 
-                If PREVmonth <> CURRmonth Then
+                If PREVmonth <> CURRmonth Or FDate.Year <> currDate.Year Then
                     Dim qq As String = "insert into NonSaleRegSumm values(?,?,?"
 
                     For i = 0 To NONnoOfField - 1
@@ -799,6 +799,7 @@ h1:
                     total(i - 9) = total(i - 9) + Val(INV.Tables("INV").Rows(p).Item(i).ToString)
                 Next
                 PREVmonth = CURRmonth
+                FDate = currDate
                 forMonth = smonth(PREVmonth) & currDate.Year
 
             Next
