@@ -765,10 +765,12 @@ Public Class AdvisedEntry
         Dim missValue As Object = Reflection.Missing.Value
 
         Dim xlApp As Excel.Application
-        Dim xlWorkBook As Excel.Workbook
-        Dim xlWorkSheet As Excel.Worksheet
+        Dim xlWorkBook As Excel.Workbook = Nothing
+        Dim xlWorkSheet As Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
 
         xlApp = New Excel.ApplicationClass()
+        Try
         xlWorkBook = xlApp.Workbooks.Add(missValue)
         xlWorkSheet = xlWorkBook.Sheets("sheet1")
 
@@ -782,16 +784,18 @@ Public Class AdvisedEntry
             Next
         Next
 
-        xlWorkSheet.SaveAs("report.xls")
-        xlWorkBook.Close()
-        xlApp.Quit()
+        xlWorkSheet.SaveAs(reportPath)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
 
 
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
         MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click

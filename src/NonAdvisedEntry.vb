@@ -677,8 +677,10 @@ Public Class NonAdvisedEntry
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim excel As New Microsoft.Office.Interop.Excel.Application
-        Dim wBook As Microsoft.Office.Interop.Excel.Workbook
-        Dim wSheet As Microsoft.Office.Interop.Excel.Worksheet
+        Dim wBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim wSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
         wBook = excel.Workbooks.Add(misValue)
         wSheet = wBook.Sheets("sheet1")
 
@@ -690,16 +692,17 @@ Public Class NonAdvisedEntry
                 wSheet.Cells(i + 2, j + 1) = dg1.Item(j, i).Value.ToString()
             Next
         Next
-        ' The name has no folder, so Excel decides where the file is saved. The same bare name is
-        ' handed to Excel below.
-        wSheet.SaveAs("report.xls")
-        wBook.Close()
-        excel.Quit()
-        releaseObject(excel)
-        releaseObject(wBook)
-        releaseObject(wSheet)
+        ' The full path in the current folder is saved and the same path is handed to Excel below.
+        wSheet.SaveAs(reportPath)
+        Finally
+            If wBook IsNot Nothing Then wBook.Close(False)
+            excel.Quit()
+            releaseObject(excel)
+            releaseObject(wBook)
+            releaseObject(wSheet)
+        End Try
         MsgBox("You can find the file report.xls")
-        Process.Start("excel.Exe", "report.xls")
+        Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
