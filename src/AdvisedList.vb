@@ -207,10 +207,12 @@ Public Class AdvisedList
         Dim iRow As Integer
         Dim missValue As Object = System.Reflection.Missing.Value
         Dim excel As excel.Application
-        Dim wBook As excel.Workbook
-        Dim wSheet As excel.Worksheet
+        Dim wBook As excel.Workbook = Nothing
+        Dim wSheet As excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
 
         excel = New excel.Application()
+        Try
         wBook = excel.Workbooks.Add(missValue)
         wSheet = wBook.Sheets("sheet1")
 
@@ -227,15 +229,16 @@ Public Class AdvisedList
                 wSheet.Cells(iRow + 2, iColumn + 1) = dg1.Item(iColumn, iRow).Value.ToString
             Next
         Next
-        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
         wSheet.SaveAs(reportPath, missValue, missValue, missValue, missValue, missValue, missValue, missValue, missValue, missValue)
-        wBook.Close(missValue, missValue, missValue)
-        ' Excel is told to quit before the interop objects are released.
-        excel.Quit()
+        Finally
+            If wBook IsNot Nothing Then wBook.Close(False)
+            ' Excel is told to quit before the interop objects are released.
+            excel.Quit()
 
-        releaseObject(excel)
-        releaseObject(wBook)
-        releaseObject(wSheet)
+            releaseObject(excel)
+            releaseObject(wBook)
+            releaseObject(wSheet)
+        End Try
 
         MsgBox("You can find the file report.xls")
         ' Opens the saved file in a new Excel process.

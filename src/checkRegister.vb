@@ -16,8 +16,10 @@ Public Class checkRegister
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim app As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.ApplicationClass
-        Dim wb As Microsoft.Office.Interop.Excel.Workbook
-        Dim ws As Microsoft.Office.Interop.Excel.Worksheet
+        Dim wb As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim ws As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
         wb = app.Workbooks.Add(misValue)
         ws = wb.Sheets("sheet1")
         Dim i, j As Integer
@@ -30,13 +32,14 @@ Public Class checkRegister
                 ws.Cells(j + 2, k + 1) = dg1(k, j).Value.ToString()
             Next
         Next
-        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
         ws.SaveAs(reportPath)
-        wb.Close()
-        app.Quit()
-        releaseObject(app)
-        releaseObject(wb)
-        releaseObject(ws)
+        Finally
+            If wb IsNot Nothing Then wb.Close(False)
+            app.Quit()
+            releaseObject(app)
+            releaseObject(wb)
+            releaseObject(ws)
+        End Try
         MsgBox("You can find the file report.xls")
         System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
