@@ -20,8 +20,11 @@ Public Class NonSaleReg
 
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim ex As New Microsoft.Office.Interop.Excel.Application()
-        Dim excelWorkBook As Microsoft.Office.Interop.Excel.Workbook = ex.Workbooks.Add(misValue)
-        Dim excelWorksheet As Microsoft.Office.Interop.Excel.Worksheet
+        Dim excelWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim excelWorksheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath(m_strFile)
+        Try
+        excelWorkBook = ex.Workbooks.Add(misValue)
         excelWorksheet = excelWorkBook.Sheets("sheet1")
 
         For i As Integer = 0 To (dg1.ColumnCount - 1)
@@ -40,14 +43,16 @@ Public Class NonSaleReg
         Next
 
         excelWorksheet.Cells.EntireColumn.AutoFit()
-        excelWorksheet.SaveAs(m_strFile)
-        excelWorkBook.Close()
-        ex.Quit()
-        releaseObject(ex)
-        releaseObject(excelWorkBook)
-        releaseObject(excelWorksheet)
+        excelWorksheet.SaveAs(reportPath)
+        Finally
+            If excelWorkBook IsNot Nothing Then excelWorkBook.Close(False)
+            ex.Quit()
+            releaseObject(ex)
+            releaseObject(excelWorkBook)
+            releaseObject(excelWorksheet)
+        End Try
         MsgBox("You can find the file " & m_strFile)
-        System.Diagnostics.Process.Start("excel.Exe", m_strFile)
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
     End Sub
 
