@@ -104,7 +104,8 @@ Public Class DoRepo
                     shXl.Cells(c + 2, d + 1) = dg1(d, c).Value.ToString
                 Next
             Next
-            shXl.SaveAs("report.xls")
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+            shXl.SaveAs(reportPath)
             wbXl.Close()
             appXL.Quit()
             releaseObject(appXL)
@@ -112,7 +113,7 @@ Public Class DoRepo
             releaseObject(shXl)
             appXL = Nothing
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally

@@ -53,7 +53,8 @@ Partial Public Class IndentReg
             Next
 
             'Save and release resources
-            excelsheet.SaveAs("report.xls")
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+            excelsheet.SaveAs(reportPath)
             ' The workbook is closed and Excel quit before the COM references are released.
             excelbook.Close()
             excelapp.Quit()
@@ -62,7 +63,7 @@ Partial Public Class IndentReg
             releaseObject(excelsheet)
             MsgBox("You can find the file report.xls")
             ' The file is reopened by name in a new Excel process after the first one has quit.
-            System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
