@@ -23,13 +23,15 @@ Partial Public Class IndentReg
         End Try
     End Sub
     Private Sub exp_excel_Click(sender As System.Object, e As System.EventArgs) Handles exp_excel.Click
+        Dim excelapp As Microsoft.Office.Interop.Excel.Application = Nothing
+        Dim excelbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Try
             'Create new WB and WS
             Dim missing = System.Reflection.Missing.Value
             ' This starts a separate Excel process, which has to be quit and released below or it
             ' keeps running.
-            Dim excelapp = New Microsoft.Office.Interop.Excel.Application
-            Dim excelbook = excelapp.Workbooks.Add(missing)
+            excelapp = New Microsoft.Office.Interop.Excel.Application
+            excelbook = excelapp.Workbooks.Add(missing)
             Dim excelsheet As Microsoft.Office.Interop.Excel.Worksheet
             ' The sheet is looked up by the name Excel gives the first sheet of a new workbook.
             excelsheet = excelbook.Sheets("sheet1")
@@ -61,10 +63,17 @@ Partial Public Class IndentReg
             releaseObject(excelapp)
             releaseObject(excelbook)
             releaseObject(excelsheet)
+            excelapp = Nothing
             MsgBox("You can find the file report.xls")
             ' The file is reopened by name in a new Excel process after the first one has quit.
             System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
         Catch ex As Exception
+            If excelapp IsNot Nothing Then
+                If excelbook IsNot Nothing Then excelbook.Close(False)
+                excelapp.Quit()
+                releaseObject(excelbook)
+                releaseObject(excelapp)
+            End If
             MsgBox(ex.Message)
         End Try
     End Sub

@@ -30,36 +30,39 @@ Public Class TransferQ
     End Function
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
-        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim i As Integer
         Dim j As Integer
 
         xlApp = New Microsoft.Office.Interop.Excel.ApplicationClass
-        xlWorkBook = xlApp.Workbooks.Add(misValue)
-        xlWorkSheet = xlWorkBook.Sheets("sheet1")
-
-        For i = 0 To dg1.ColumnCount - 1
-            xlWorkSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-
-        ' Stops one row short because the grid's last row is the empty new-row placeholder. Data
-        ' rows start at sheet row 2, below the header row.
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                xlWorkSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
-            Next
-        Next
-
         Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
-        xlWorkSheet.SaveAs(reportPath)
-        xlWorkBook.Close()
-        xlApp.Quit()
+        Try
+            xlWorkBook = xlApp.Workbooks.Add(misValue)
+            xlWorkSheet = xlWorkBook.Sheets("sheet1")
 
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet)
+            For i = 0 To dg1.ColumnCount - 1
+                xlWorkSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
+            Next
+
+            ' Stops one row short because the grid's last row is the empty new-row placeholder. Data
+            ' rows start at sheet row 2, below the header row.
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    xlWorkSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+                Next
+            Next
+
+            xlWorkSheet.SaveAs(reportPath)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet)
+        End Try
 
         MsgBox("You can find the file report.xls")
         Process.Start("excel.Exe", """" & reportPath & """")
