@@ -176,7 +176,7 @@ Public Class TransferQ
             Next
             ' Scales to grams (1 Qtl = 100000 g). For 385250: 385250 \ 100000 = 3 Qtl, (385250 \
             ' 1000) Mod 100 = 85 Kg, 385250 Mod 1000 = 250 Grm.
-            tt1 = 100000 * CDbl(tt)
+            tt1 = Math.Round(100000 * CDbl(tt))
             totqty11.Text = Format(Int(tt1 / 100000), "0")
             totqty21.Text = Format(Int(tt1 / 1000) Mod 100, "00")
             totqty31.Text = Format(tt1 Mod 1000, "000")

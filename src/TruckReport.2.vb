@@ -34,7 +34,7 @@ Partial Public Class TruckReport
                 sum = sum + dsDepo.Tables("cha").Rows(i)(1).ToString
 
             Next
-            diff = 100000 * sum
+            diff = Math.Round(100000 * sum)
             totqty11.Text = Format(Int(diff / 100000), "0")
             totqty21.Text = Format(Int(diff / 1000) Mod 100, "00")
             totqty31.Text = Format(diff Mod 1000, "000")
@@ -115,7 +115,7 @@ Partial Public Class TruckReport
             For i = 0 To r - 1
                 sum = sum + dsDepo.Tables("cha").Rows(i)(2).ToString
             Next
-            diff = 100000 * sum
+            diff = Math.Round(100000 * sum)
             dtotqty11.Text = Format(Int(diff / 100000), "0")
             dtotqty21.Text = Format(Int(diff / 1000) Mod 100, "00")
             dtotqty31.Text = Format(diff Mod 1000, "000")
@@ -334,7 +334,7 @@ Partial Public Class TruckReport
             For i = 0 To r - 1
                 sum = sum + ds1.Tables("cha").Rows(i)(6).ToString
             Next
-            total = 100000 * sum
+            total = Math.Round(100000 * sum)
             dtotqty11.Text = Format(Int(total / 100000), "0")
             dtotqty21.Text = Format(Int(total / 1000) Mod 100, "00")
             dtotqty31.Text = Format(total Mod 1000, "000")

@@ -130,7 +130,7 @@ Partial Public Class TruckReport
             Next
             ' Splits the total across three boxes. For 12.34567 the value is 1234567, giving 12,
             ' "34" and "567". Format rounds any fractional remainder from Mod.
-            Dim totamt11 As Double = 100000 * totqty1
+            Dim totamt11 As Double = Math.Round(100000 * totqty1)
             totqty11.Text = Format(Int(totamt11 / 100000), "0")
             totqty21.Text = Format(Int(totamt11 / 1000) Mod 100, "00")
             totqty31.Text = Format(totamt11 Mod 1000, "000")
