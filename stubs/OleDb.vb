@@ -69,7 +69,7 @@ Namespace Global.System.Data.OleDb
         Public Sub Close()
             If Db IsNot Nothing Then Db.Close() : Db = Nothing
             opened = False
-            Pending = Nothing
+            If Pending IsNot Nothing Then Pending.Connection = Nothing : Pending = Nothing
         End Sub
 
         ''' <summary>One local transaction at a time, as Jet has; closing the connection rolls it back.</summary>
@@ -115,11 +115,11 @@ Namespace Global.System.Data.OleDb
         Friend Db As SqliteTransaction
 
         Public Sub Commit()
-            Db.Commit() : Connection.Pending = Nothing
+            Db.Commit() : Connection.Pending = Nothing : Connection = Nothing
         End Sub
 
         Public Sub Rollback()
-            Db.Rollback() : Connection.Pending = Nothing
+            Db.Rollback() : Connection.Pending = Nothing : Connection = Nothing
         End Sub
     End Class
 
