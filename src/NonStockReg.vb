@@ -19,7 +19,7 @@ Public Class NonStockReg
         xcellapp = New excel.Application
         Dim book As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Dim sheet1 As Microsoft.Office.Interop.Excel.Worksheet = Nothing
-        Dim fpath As String = System.IO.Path.GetFullPath("report.xls")
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
         Try
             book = xcellapp.Workbooks.Add(oMissing)
             sheet1 = book.Sheets("sheet1")
@@ -38,7 +38,7 @@ Public Class NonStockReg
                 Next
             Next
 
-            sheet1.SaveAs(fpath)
+            sheet1.SaveAs(reportPath)
         Finally
             If book IsNot Nothing Then book.Close(False)
             xcellapp.Quit()
@@ -51,7 +51,7 @@ Public Class NonStockReg
 
         MsgBox("You can find the file report.xls")
 
-        Process.Start("excel.Exe", """" & fpath & """")
+        Process.Start("excel.Exe", """" & reportPath & """")
 
     End Sub
 

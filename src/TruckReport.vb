@@ -56,15 +56,15 @@ Partial Public Class TruckReport
                 Next
             Next
 
-            Dim fp As String = System.IO.Path.GetFullPath("report.xls")
-            xs.SaveAs(fp)
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+            xs.SaveAs(reportPath)
             xw.Close()
             xa.Quit()
             releaseObject(xa)
             releaseObject(xw)
             releaseObject(xs)
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", """" & fp & """")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
         Catch ex As Exception
             closeExcel(xa, xw)
@@ -365,15 +365,15 @@ Partial Public Class TruckReport
             Next
 
 
-            Dim fp As String = System.IO.Path.GetFullPath("report.xls")
-            xs.SaveAs(fp)
+            Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+            xs.SaveAs(reportPath)
             xw.Close()
             xa.Quit()
             releaseObject(xa)
             releaseObject(xw)
             releaseObject(xs)
             MsgBox("You can find the file report.xls")
-            System.Diagnostics.Process.Start("excel.Exe", """" & fp & """")
+            System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
 
         Catch ex As Exception
             closeExcel(xa, xw)
