@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>The start's forms (issue 5): login, users, dealers, commodities, transfers, purchases,
+''' <summary>The start's forms: login, users, dealers, commodities, transfers, purchases,
 ''' Tools menu jobs and MainMenu's Create Stock Register.</summary>
 Public Class StartTests
     Private Shared Sub NewCommodity(name As String, rate As String, qty As String, day As Date)
