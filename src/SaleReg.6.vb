@@ -79,8 +79,8 @@ Partial Public Class SaleReg
 
 
                     n2 = dsDepo.Tables("cha").Rows(k)(1).ToString()
-                    ' The amount is read in the machine culture, so a non-numeric amount becomes 0. The
-                    ' amount is then fixed to two decimals, e.g. 1250.5 gives "1250.50".
+                    ' The amount is read as a number in the machine's culture; a non-numeric amount
+                    ' becomes 0. It is then fixed to two decimals, e.g. 1250.5 gives "1250.50".
                     l = Format(If(IsNumeric(dsDepo.Tables("cha").Rows(k)(3)), CDbl(dsDepo.Tables("cha").Rows(k)(3)), 0), "0.00")
 
                     qty = n2
