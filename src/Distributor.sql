@@ -86,7 +86,7 @@ CREATE TABLE DoMasterTemp (DOno TEXT COLLATE NOCASE, DOdate TEXT COLLATE NOCASE,
   GoDown TEXT COLLATE NOCASE, Commodity TEXT COLLATE NOCASE, QtyAlloted NUMBER, Rate NUMBER, Amount NUMBER,
   DistriRate NUMBER, DistriAmt NUMBER, DealerRate NUMBER, DealerAmt NUMBER, TotalRebate NUMBER, NetAmt NUMBER,
   SCFSOrderNo TEXT COLLATE NOCASE, FciRoDate TEXT COLLATE NOCASE);
--- QtyLifted is col 4 (IndentReg.3.vb aa.* reads).
+-- QtyLifted is col 4 (IndentReg.DoEntryAndReports.vb aa.* reads).
 CREATE TABLE DoQtyLifted (DOno TEXT COLLATE NOCASE, LiftDate TEXT COLLATE NOCASE, LiftTime TEXT COLLATE NOCASE,
   Truck TEXT COLLATE NOCASE, QtyLifted NUMBER, NoOfBag NUMBER);
 CREATE TABLE DoAmtDeposit (DOno TEXT COLLATE NOCASE, DepositDate TEXT COLLATE NOCASE, BankName TEXT COLLATE NOCASE,
