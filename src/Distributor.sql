@@ -58,7 +58,7 @@ CREATE TABLE NonMemoMaster (MemoNo NUMBER PRIMARY KEY, MemoDate TEXT COLLATE NOC
 CREATE TABLE NonMemoItem (MemoNo NUMBER, Commodity TEXT COLLATE NOCASE, Qty NUMBER, Rate NUMBER, Amount NUMBER,
   Unit TEXT COLLATE NOCASE);
 CREATE TABLE NonMemoItemTem (Commodity TEXT COLLATE NOCASE, Qty NUMBER, Rate NUMBER, Amount NUMBER, Unit TEXT COLLATE NOCASE);
--- A second insert of one commodity must fail ("Duplicate Commodity", NonCashMemo.3.vb).
+-- A second insert of one commodity must fail ("Duplicate Commodity", NonCashMemo.MemoEntry.vb).
 CREATE TABLE dumy (Commodity TEXT COLLATE NOCASE);
 CREATE UNIQUE INDEX dumyCommodity ON dumy (Commodity);
 -- Memo print buffer: MemoMaster's 14 columns (insert ... select m.*), then the item and totals.
