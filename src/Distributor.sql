@@ -129,7 +129,7 @@ CREATE TABLE Balance (Particular TEXT COLLATE NOCASE, DealerCode TEXT COLLATE NO
   SPECIAL_COUPON_RICE NUMBER, Total NUMBER, Note1 TEXT COLLATE NOCASE, Status TEXT COLLATE NOCASE);
 
 -- Sale registers. The pair columns are the 12 PDS commodities the code hard-codes
--- (SaleReg.5.vb:278, checkRegister.vb:514), in Commo order (order by Commodity).
+-- (SaleReg.MonthlySales.vb:278, checkRegister.vb:514), in Commo order (order by Commodity).
 -- SaleRegHead/SaleRegSumm take 1+2n / 3+2n values for n Commo rows: made here for n = 0;
 -- SetOpening adds 2 columns to each per new commodity (and a SaleReg pair / checkReg column
 -- for a commodity outside the 12).
@@ -145,7 +145,7 @@ CREATE TABLE SaleReg (MemoDate TEXT COLLATE NOCASE, MemoNo NUMBER, DealerCode TE
 CREATE TABLE SaleRegHead (Period TEXT COLLATE NOCASE);
 CREATE TABLE SaleRegSumm (DealerCode TEXT COLLATE NOCASE, DealerName TEXT COLLATE NOCASE,
   DealerAddress TEXT COLLATE NOCASE);
--- Filled by "insert into SaleRegprint select * from SaleRegTemp" (SaleReg.4.vb:199 layout).
+-- Filled by "insert into SaleRegprint select * from SaleRegTemp" (SaleReg.PeriodReports.vb:199 layout).
 CREATE TABLE SaleRegPrint (DealerCode TEXT COLLATE NOCASE, DName TEXT COLLATE NOCASE, DAddress TEXT COLLATE NOCASE,
   NFSA NUMBER, Additional NUMBER, Period TEXT COLLATE NOCASE);
 -- Check register: SaleRegTemp's layout (checkRegister.vb:169), one text column per commodity.
