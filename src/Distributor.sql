@@ -170,7 +170,7 @@ CREATE TABLE CommoStockTemp (Commodity TEXT COLLATE NOCASE, SDate TEXT COLLATE N
   Received NUMBER, Total NUMBER, Sale NUMBER, Shortage NUMBER, Closing NUMBER, FromDate TEXT COLLATE NOCASE,
   ToDate TEXT COLLATE NOCASE, InTransfer NUMBER, FromCommo TEXT COLLATE NOCASE, OutTransfer NUMBER,
   ToCommo TEXT COLLATE NOCASE);
--- Transport print buffer: 13 columns as TruckReport.2.vb:249 inserts them (DoRepo.vb:392/405,
+-- Transport print buffer: 13 columns as TruckReport.DeliveryCharges.vb:249 inserts them (DoRepo.vb:392/405,
 -- dead code, give only 9 values and would fail).
 CREATE TABLE RateAmtTemp (iName TEXT COLLATE NOCASE, Qty NUMBER, Amount NUMBER, Rate NUMBER, Charge NUMBER,
   LoadingRate NUMBER, LoadingCharge NUMBER, UnloadingRate NUMBER, UnloadingCharge NUMBER,
