@@ -707,8 +707,8 @@ Public Class RateChange
             For i As Integer = 0 To s - 1
                 CommDe = ds0.Tables("cha").Rows(i)(0).ToString
                 ' DoEvents lets the form repaint during this per-dealer loop, which issues many
-                ' queries.
-                Me.Enabled = True
+                ' queries; the form takes no clicks until the loop ends.
+                Me.Enabled = False
                 System.Windows.Forms.Application.DoEvents()
                 ' Per-dealer totals for the month, one row per commodity. The INV filter is
                 ' spliced after "and", so it must be a complete boolean expression.
@@ -940,6 +940,7 @@ Public Class RateChange
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            Me.Enabled = True
             Me.Cursor = Cursors.Default
             cn.Close()
         End Try
