@@ -693,16 +693,7 @@ Public Class BalanceQty
                     MsgBox(ex.ToString)
                 End Try
                 ' Ends by showing RetuMasterPrint in the grid and opening the print form over it.
-                st = "select * from RetuMasterPrint"
-                adp = New OleDb.OleDbDataAdapter(st, cn)
-                dsDepo = New DataSet
-                r = adp.Fill(dsDepo, "cha")
-                co.Text = r
-                dg1.DataSource = dsDepo
-                dg1.DataMember = "cha"
-                stPrint = "select * from RetuMasterPrint"
-                Dim cform As New SaleReg_PRINT
-                cform.Show()
+                showTable("RetuMasterPrint")
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -725,8 +716,15 @@ Public Class BalanceQty
     ''' Button6 calls it directly.
     ''' </summary>
     Private Sub LedgerSumm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerSumm.Click
+        showTable("Balance")
+    End Sub
+
+    ''' <summary>
+    ''' Shows the table in the grid and opens the print form over it through stPrint.
+    ''' </summary>
+    Private Sub showTable(ByVal table As String)
         Try
-            st = "select * from Balance"
+            st = "select * from " & table
             adp = New OleDb.OleDbDataAdapter(st, cn)
             dsDepo = New DataSet
             dg1.DataSource = dsDepo
@@ -734,7 +732,7 @@ Public Class BalanceQty
             co.Text = r
             dg1.DataSource = dsDepo
             dg1.DataMember = "cha"
-            stPrint = "select * from Balance"
+            stPrint = st
             Dim cform As New SaleReg_PRINT
             cform.Show()
         Catch ex As Exception
