@@ -493,7 +493,7 @@ Public Class AdvisedEntry
             End If
             cn.Open()
 
-            st = "update MemoAdvItem set Qty=qty*?,NoOfWeek=? where forWeek=? and forMonth=? and Block=?"
+            st = "update MemoAdvItem set Qty=qty*?/NoOfWeek,NoOfWeek=? where forWeek=? and forMonth=? and Block=?"
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", Double.Parse(noWee.Text, Globalization.CultureInfo.InvariantCulture))
             cmd.Parameters.AddWithValue("?", Double.Parse(noWee.Text, Globalization.CultureInfo.InvariantCulture))
@@ -518,9 +518,9 @@ Public Class AdvisedEntry
         Try
 
             If dco = "" Then
-                st = "select m.DealerCode,Dname,  Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  forWeek=? and forMonth=? and Block=? order by 1"
+                st = "select m.DealerCode,Dname,  Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,m.Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  forWeek=? and forMonth=? and m.Block=? order by 1"
             Else
-                st = "select m.DealerCode,Dname, Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  m.DealerCode=? and forWeek=? and forMonth=? and Block=? order by 1"
+                st = "select m.DealerCode,Dname, Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,m.Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  m.DealerCode=? and forWeek=? and forMonth=? and m.Block=? order by 1"
             End If
             adp = New OleDbDataAdapter(st, cn)
             If dco <> "" Then adp.SelectCommand.Parameters.AddWithValue("?", dco)

@@ -49,9 +49,9 @@ Public Class AdvisedList
 
 
             If (dco = "") Then
-                st = "select m.DealerCode,Dname,  Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  forWeek=? and forMonth=? and Block=? order by 1"
+                st = "select m.DealerCode,Dname,  Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,m.Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  forWeek=? and forMonth=? and m.Block=? order by 1"
             Else
-                st = "select m.DealerCode,Dname, Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  m.DealerCode=? and forWeek=? and forMonth=? and Block=? order by 1"
+                st = "select m.DealerCode,Dname, Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,m.Block from MemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  m.DealerCode=? and forWeek=? and forMonth=? and m.Block=? order by 1"
             End If
             adp = New OleDbDataAdapter(st, cn)
             ' OLE DB binds ? markers by position, not by name, so parameters must be added in the

@@ -269,8 +269,8 @@ Public Class BalanceQty
                 Dim ds As New DataSet
                 r = adp.Fill(ds, "cha")
 
-                ' Checked before the delete so a wrong SlNo reports "Data Not Present" instead of
-                ' deleting nothing silently.
+                ' Checked before the update so a wrong SlNo reports "Data Not Present" instead of
+                ' updating nothing silently.
                 If r = 0 Then
                     MsgBox(" Data Not Present. At first Save Data.")
                     Exit Sub
@@ -278,8 +278,10 @@ Public Class BalanceQty
                 If cn.State = ConnectionState.Closed Then
                     cn.Open()
                 End If
-                st = "delete from AdjuMaster where SlNo=?"
+                st = "update AdjuMaster set DealerCode=?,Dname=? where SlNo=?"
                 cmd = New OleDb.OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", dcod.Text)
+                cmd.Parameters.AddWithValue("?", dnam.Text)
                 cmd.Parameters.AddWithValue("?", cNo.Text)
                 cmd.ExecuteNonQuery()
 

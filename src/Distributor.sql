@@ -36,8 +36,8 @@ CREATE TABLE MemoItemTem (Commodity TEXT COLLATE NOCASE, Qty NUMBER, Rate NUMBER
 -- (Save for Cash Memo, AdvisedEntry.vb:455, NonAdvisedEntry.vb:395), update Qty/NoOfWeek (Adjust),
 -- delete (AdvisedList) and read the rest by name. showItem's Rate and Amount (AdvisedEntry.vb:517,
 -- AdvisedList.vb:52, NonAdvisedEntry.vb:452) get no column: no visible job reaches showItem (never
--- called, or only from AdvisedList's orphan Button2_Click), and its unqualified Block is ambiguous
--- between this table and dealer, so no column or view would make it run.
+-- called, or only from AdvisedList's orphan Button2_Click), and the 9-value inserts named above leave
+-- no room for two more columns.
 -- FromDate holds cSCF ("NA" or order no. & date; cdate gives NULL for those, so AdvisedList's
 -- period list skips them); ToDate is always 'NA'. The key makes a second save of a week fail
 -- ("Already Exist Advice List of the Week.").

@@ -427,9 +427,9 @@ Public Class NonAdvisedEntry
         Try
             If cMon.Text = "" Or cWee.Text = "" Or noWee.Text = "" Or dblo.Text = "" Then MsgBox(" Empty Week Data.") : Exit Sub
             cn.Open()
-            ' Multiplies the stored quantity every time it runs. Pressing it twice with 2 weeks
-            ' turns 1.5 into 6. NoOfWeek is overwritten, not accumulated.
-            st = "update NonMemoAdvItem set Qty=qty*?,NoOfWeek=? where forWeek=? and forMonth=? and Block=?"
+            ' The stored quantity is for NoOfWeek weeks, so it is scaled from that count to the new
+            ' one. Pressing it twice with 2 weeks leaves 1.5 at 3. NoOfWeek is overwritten.
+            st = "update NonMemoAdvItem set Qty=qty*?/NoOfWeek,NoOfWeek=? where forWeek=? and forMonth=? and Block=?"
             cmd = New OleDbCommand(st, cn)
             ' CDbl throws on non-numeric text, which lands in the catch below.
             cmd.Parameters.AddWithValue("@Factor", CDbl(noWee.Text))
@@ -454,9 +454,9 @@ Public Class NonAdvisedEntry
     Public Sub showItem(ByVal cmo As String, ByVal cwe As String, ByVal dco As String, ByVal bl As String)
         Try
             If dco = "" Then
-                st = "select m.DealerCode,Dname,  Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,Block from NonMemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  forWeek=? and forMonth=? and Block=? order by 1"
+                st = "select m.DealerCode,Dname,  Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,m.Block from NonMemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  forWeek=? and forMonth=? and m.Block=? order by 1"
             Else
-                st = "select m.DealerCode,Dname, Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,Block from NonMemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  m.DealerCode=? and forWeek=? and forMonth=? and Block=? order by 1"
+                st = "select m.DealerCode,Dname, Commodity,format(Qty,'0.00000') as Quantity,Rate,format(Amount,'0.00') as Amt,NoOfWeek,FromDate,m.Block from NonMemoAdvItem m,dealer where m.DealerCode=dealer.DealerCode and  m.DealerCode=? and forWeek=? and forMonth=? and m.Block=? order by 1"
             End If
             adp = New OleDbDataAdapter(st, cn)
             If dco <> "" Then adp.SelectCommand.Parameters.AddWithValue("@DealerCode", dco)

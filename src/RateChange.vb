@@ -413,12 +413,14 @@ Public Class RateChange
             If ddi.Text = "" Then ddi.Text = 0
             cn.Open()
             ' Update is done as delete then re-insert, using the same parameter order as
-            ' dSAVE_Click.
+            ' dSAVE_Click. Both run in one transaction, so a refused insert keeps the old row
+            ' (closing the connection rolls it back).
+            Dim tr As OleDb.OleDbTransaction = cn.BeginTransaction()
             st = "delete from RateDealer where DealerCode='" & SqlText(dcod.Text.Trim) & "'"
-            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd = New OleDb.OleDbCommand(st, cn, tr)
             cmd.ExecuteNonQuery()
             st = "insert into RateDealer values(?,?,?,?,?,?,'')"
-            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd = New OleDb.OleDbCommand(st, cn, tr)
             cmd.Parameters.AddWithValue("?", dcod.Text)
             cmd.Parameters.AddWithValue("?", ddi.Text)
             cmd.Parameters.AddWithValue("?", draF.Text)
@@ -426,6 +428,7 @@ Public Class RateChange
             cmd.Parameters.AddWithValue("?", draU.Text)
             cmd.Parameters.AddWithValue("?", ent)
             cmd.ExecuteNonQuery()
+            tr.Commit()
             MsgBox(" Successfully Updated.")
             Call ddisp_Click(sender, e)
         Catch ex As Exception
@@ -445,12 +448,13 @@ Public Class RateChange
             If graF.Text = "" Then graF.Text = 0
             If gdi.Text = "" Then gdi.Text = 0
             cn.Open()
-            ' Replaces the godown's row by delete then insert, like ddele_Click.
+            ' Replaces the godown's row by delete then insert in one transaction, like ddele_Click.
+            Dim tr As OleDb.OleDbTransaction = cn.BeginTransaction()
             st = "delete from RateGodown where GoDown='" & SqlText(gna.Text.Trim) & "'"
-            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd = New OleDb.OleDbCommand(st, cn, tr)
             cmd.ExecuteNonQuery()
             st = "insert into RateGodown values(?,?,?,?,?,?)"
-            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd = New OleDb.OleDbCommand(st, cn, tr)
             cmd.Parameters.AddWithValue("?", gna.Text)
             cmd.Parameters.AddWithValue("?", gdi.Text)
             cmd.Parameters.AddWithValue("?", graF.Text)
@@ -458,6 +462,7 @@ Public Class RateChange
             cmd.Parameters.AddWithValue("?", graU.Text)
             cmd.Parameters.AddWithValue("?", ent)
             cmd.ExecuteNonQuery()
+            tr.Commit()
             MsgBox(" Successfully Updated.")
             st = "select * from RateGodown where GoDown='" & SqlText(gna.Text) & "'"
             Call gshow(st)

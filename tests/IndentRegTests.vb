@@ -352,7 +352,10 @@ Public Class IndentRegTests
                 p.Close()
             Next
             Assert.Equal("schemeAmount", type)
+            Dim july = db.Scalar("select SCFSOrderNo from DoMaster where DOno='D2'")
             Ui.Click(g.Button5)
+            ' Only the period's D.O. takes the range as its order number.
+            Assert.Equal({g.dp1.Text & " - " & g.dp2.Text, july}, {db.Scalar("select SCFSOrderNo from DoMaster where DOno='D1'"), db.Scalar("select SCFSOrderNo from DoMaster where DOno='D2'")})
             Dim q = Application.OpenForms.OfType(Of SaleReg_PRINT)().Last()
             Assert.IsType(Of cr2_SchemewiseRebate)(q.CRV1.ReportSource)
             Assert.Equal(1, CType(q.CRV1.ReportSource, cr2_SchemewiseRebate).Data.Rows.Count)

@@ -324,6 +324,29 @@ Public Class ShortageRateTests
     End Sub
 
     <Fact>
+    Public Sub RateUpdateThatTheDatabaseRefusesKeepsTheOldRate()
+        Using db As New TestDb, dlg As New Dialogs
+            Dim f = Rates(db)
+            db.Exec("insert into RateDealer values('1',12,5,1,2,'01-04-2025','')")
+            db.Exec("insert into RateGodown values('FCI KALNA',20,7,1,1,'01-04-2025')")
+            ' As Access does, the loading rate (a Number column) refuses text.
+            Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(db.Folder, "Distributor.mdb"))
+                c.Open()
+                For Each rateTable In {"RateDealer", "RateGodown"}
+                    Call New Mono.Data.Sqlite.SqliteCommand("create trigger " & rateTable & "Number before insert on " & rateTable & " when typeof(new.LoadingRate)='text' begin select raise(abort, 'Data type mismatch in criteria expression.'); end", c).ExecuteNonQuery()
+                Next
+            End Using
+            f.dcod.Text = "1" : f.ddi.Text = "30" : f.draF.Text = "6" : f.draL.Text = "" : f.draU.Text = "2"
+            Ui.Click(f.ddele)
+            f.gna.Text = "FCI KALNA" : f.gdi.Text = "25" : f.graF.Text = "7" : f.graL.Text = "" : f.graU.Text = "1"
+            Ui.Click(f.gdele)
+            Assert.Equal({"Check Selection.", "Check Selection."}, dlg.Messages)
+            Assert.Equal("12", db.Scalar("select Distance from RateDealer where DealerCode='1'").ToString)
+            Assert.Equal("20", db.Scalar("select Distance from RateGodown").ToString)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DealerRateShowPickAndUnratedList()
         Using db As New TestDb, dlg As New Dialogs
             Dim f = Rates(db)
