@@ -108,8 +108,9 @@ CREATE TABLE TransferDtoD (TranNo NUMBER, TranType TEXT COLLATE NOCASE, SDate TE
   Rate NUMBER, Amount NUMBER, Vehicle TEXT COLLATE NOCASE, TransportCost NUMBER, Remark TEXT COLLATE NOCASE,
   Address TEXT COLLATE NOCASE);
 
--- Adjustments: no writer in src. The grid click takes cell 18 as SlNo (BalanceQty.vb:239), so
--- SlNo is col 18, after the header and the form's 13 quantities (q0..q12, Balance's order).
+-- Adjustments: no insert in src (Update Old Entry rewrites DealerCode and Dname). The grid click
+-- takes cell 18 as SlNo (BalanceQty.vb:239), so SlNo is col 18, after the header and the form's
+-- 13 quantities (q0..q12, Balance's order).
 CREATE TABLE AdjuMaster (AdjuDate TEXT COLLATE NOCASE, forMonth TEXT COLLATE NOCASE, forWeek TEXT COLLATE NOCASE,
   DealerCode TEXT COLLATE NOCASE, Dname TEXT COLLATE NOCASE, AAY_ATTA NUMBER, AAY_RICE NUMBER, AAY_WHEAT NUMBER,
   PHH_ATTA NUMBER, PHH_RICE NUMBER, PHH_WHEAT NUMBER, RKSY_I_RICE NUMBER, RKSY_I_WHEAT NUMBER,
